@@ -1,0 +1,57 @@
+Partial Class frmAssetsMast
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btnDataMainAdd As System.Windows.Forms.Button
+    Friend WithEvents btnDataMainEdit As System.Windows.Forms.Button
+    Friend WithEvents btnDataMainDel As System.Windows.Forms.Button
+    Friend WithEvents btnClose As System.Windows.Forms.Button
+    Friend WithEvents pnlTop1 As System.Windows.Forms.Panel
+    Friend WithEvents txtFind As System.Windows.Forms.TextBox
+    Friend WithEvents dgList As mjCtlDataGridView.mjDataGridView
+    Friend WithEvents btnExcel As System.Windows.Forms.Button
+    Friend WithEvents cmbFindKey As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbFindOP As System.Windows.Forms.ComboBox
+    Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
+    Friend WithEvents SplitContainer2 As System.Windows.Forms.SplitContainer
+    Friend WithEvents tabMain As System.Windows.Forms.TabControl
+    Friend WithEvents tpgItem As System.Windows.Forms.TabPage
+    Friend WithEvents tvItems As System.Windows.Forms.TreeView
+    Friend WithEvents picStar1 As System.Windows.Forms.PictureBox
+    Friend WithEvents lblParentPath As System.Windows.Forms.Label
+    Friend WithEvents tpgZone As System.Windows.Forms.TabPage
+    Friend WithEvents tpgDept As System.Windows.Forms.TabPage
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents pnlTop2 As System.Windows.Forms.Panel
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents tabDetails As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
+    Friend WithEvents dgHistory As mjCtlDataGridView.mjDataGridView
+    Friend WithEvents btnDataMemoDel As System.Windows.Forms.Button
+    Friend WithEvents btnDataMemoAdd As System.Windows.Forms.Button
+    Friend WithEvents dgMemo As mjCtlDataGridView.mjDataGridView
+    Friend WithEvents lblRenItem3 As System.Windows.Forms.Label
+    Friend WithEvents lblRenItem2 As System.Windows.Forms.Label
+    Friend WithEvents lblRenItem1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents m_regdate As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents m_bigo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents m_username As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents m_code As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents btnDataMemoEdit As System.Windows.Forms.Button
+    Friend WithEvents btnDataRepairEdit As System.Windows.Forms.Button
+    Friend WithEvents btnDataRepairDel As System.Windows.Forms.Button
+    Friend WithEvents btnDataRepairAdd As System.Windows.Forms.Button
+    Friend WithEvents dgRepair As mjCtlDataGridView.mjDataGridView
+End Class
