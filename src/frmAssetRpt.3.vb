@@ -4,14 +4,6 @@ Imports mjDBLibBase.mjDBFunc
 Partial Public Class frmAssetRpt
     Inherits System.Windows.Forms.Form
 
-    Private Const SQL_FROM As String = " FROM assets AS a" _
-        & " INNER JOIN codetree AS ci ON a.itemcode = ci.code" _
-        & " INNER JOIN codetree AS cd ON a.deptcode = cd.code" _
-        & " INNER JOIN codetree AS cz ON a.zonecode = cz.code" _
-        & " LEFT JOIN local_user AS uf ON a.offrcode = uf.code" _
-        & " LEFT JOIN local_user AS uu ON a.usercode = uu.code" _
-        & " LEFT JOIN customer AS c ON a.custcode = c.code"
-
     Private Sub btnQuery_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnQuery.Click
         Refresh_Sheet()
     End Sub

@@ -490,9 +490,9 @@ Public Class frmAssetsBatchEdit
                     ' "추가항목3:" becomes "추가항목3". This applies only when it is the first ticked
                     ' field.
                     sHistType = cb.Text.Substring(0, cb.Text.Length - 1)
-                Else
-                    sSql += ","
                 End If
+                ' reg_ucode always comes first, so a comma is always needed here.
+                sSql += ","
 
                 sSql += "ufield" & i & "='" & gDB.CnvSQLData(pnlContents.Controls("txtAddItem" & i).Text) & "'"
                 nCheckedCnt += 1
@@ -546,7 +546,7 @@ Public Class frmAssetsBatchEdit
             ' 변경전 데이터와 비교해 변경된 내역만 로깅..
             For i = 0 To arrList.Length - 1
                 ' 변경이전 내역 수집(품목/부서/위치/담당자/사용자)
-                Dim row As DataRow = rst.Rows(i)
+                Dim row As DataRow = rst.Select("code = " & arrList(i))(0)
 
                 ' m_sOldValues is overwritten for each asset and holds only the asset currently
                 ' being logged.
@@ -565,27 +565,27 @@ Public Class frmAssetsBatchEdit
 
                 ' 변경로그 삼입
                 ' 품목
-                If fbItem.Code <> "" OrElse fbItem.Code <> Nothing Then
+                If CheckBox2.Checked Then
                     CheckChanged("품목 변경", m_sOldValues.itemCode, m_sOldValues.itemName, fbItem.Code, fbItem.Text, arrList(i))
                 End If
 
                 ' 부서
-                If fbDept.Code <> "" OrElse fbDept.Code <> Nothing Then
+                If CheckBox9.Checked Then
                     CheckChanged("부서 변경", m_sOldValues.deptCode, m_sOldValues.deptName, fbDept.Code, fbDept.Text, arrList(i))
                 End If
 
                 ' 위치
-                If fbZone.Code <> "" OrElse fbZone.Code <> Nothing Then
+                If CheckBox10.Checked Then
                     CheckChanged("위치 변경", m_sOldValues.zoneCode, m_sOldValues.zoneName, fbZone.Code, fbZone.Text, arrList(i))
                 End If
 
                 ' 담당자
-                If fbOffr.Code <> "" OrElse fbOffr.Code <> Nothing Then
+                If CheckBox11.Checked Then
                     CheckChanged("담당자 변경", m_sOldValues.offrCode, m_sOldValues.offrName, fbOffr.Code, fbOffr.Text, arrList(i))
                 End If
 
                 ' 사용자
-                If fbUser.Code <> "" OrElse fbUser.Code <> Nothing Then
+                If CheckBox12.Checked Then
                     CheckChanged("사용자 변경", m_sOldValues.userCode, m_sOldValues.userName, fbUser.Code, fbUser.Text, arrList(i))
                 End If
             Next

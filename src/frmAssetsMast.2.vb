@@ -214,10 +214,10 @@ Partial Public Class frmAssetsMast
       UseState = dgList("usestat", rowIndex).Value
 
       Select Case UseState
-         Case enmAssetStatType.ST_DISABLE_REPAIR, enmAssetStatType.ST_DISABLE_CHANGE, _
-               enmAssetStatType.ST_DISABLE_BORROW
+         Case enmAssetStatType.CD_REPAIR, enmAssetStatType.CD_LEND, _
+               enmAssetStatType.CD_NOTUSE
             dgList.Rows(rowIndex).DefaultCellStyle.BackColor = Color.GreenYellow
-         Case enmAssetStatType.ST_REPAIR, enmAssetStatType.ST_CHANGE
+         Case enmAssetStatType.CD_LOSS, enmAssetStatType.CD_DEL
             dgList.Rows(rowIndex).DefaultCellStyle.BackColor = Color.Coral
          Case Else
             dgList.Rows(rowIndex).DefaultCellStyle = Nothing
@@ -299,6 +299,8 @@ Partial Public Class frmAssetsMast
       Else
          For Each oRows As DataGridViewRow In dgList.Rows
             If oRows.Cells("colChk").Value = 1 Then
+               ' EventSavedRowMain rewrites the current row, so the ticked row is made current.
+               dgList.CurrentCell = oRows.Cells("colChk")
                initFields = oRows.Cells("code").Value.ToString
                initFields = initFields & "\" & ";" & "Itemname"
                initFields = initFields & "\" & ";" & "parm2"
@@ -544,10 +546,10 @@ Partial Public Class frmAssetsMast
       For Each oRow As DataGridViewRow In dgList.Rows
          UseState = oRow.Cells("usestat").Value
          Select Case UseState
-            Case enmAssetStatType.ST_DISABLE_REPAIR, enmAssetStatType.ST_DISABLE_CHANGE, _
-                  enmAssetStatType.ST_DISABLE_BORROW
+            Case enmAssetStatType.CD_REPAIR, enmAssetStatType.CD_LEND, _
+                  enmAssetStatType.CD_NOTUSE
                oRow.DefaultCellStyle.BackColor = Color.GreenYellow
-            Case enmAssetStatType.ST_REPAIR, enmAssetStatType.ST_CHANGE
+            Case enmAssetStatType.CD_LOSS, enmAssetStatType.CD_DEL
                oRow.DefaultCellStyle.BackColor = Color.Coral
          End Select
       Next

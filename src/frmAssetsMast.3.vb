@@ -681,6 +681,221 @@ Partial Public Class frmAssetsMast
         DataRepairDelete()
     End Sub
 
+    Private Sub DataRepairDelete()
+        DeleteDetailRow(Me.dgRepair, "r_code", "asset_repair", "수리내역")
+    End Sub
+
+    Private Sub DeleteDetailRow(ByVal dg As DataGridView, ByVal sCodeCol As String, ByVal sTable As String, ByVal sTitle As String)
+        Dim aRow As DataGridViewRow = dg.CurrentRow
+
+        If aRow Is Nothing Then
+            MyMsg("삭제할 자료를 먼저 선택해주세요.", "")
+            Exit Sub
+        End If
+        If MyYesNo("선택한 " & sTitle & "을(를) 정말로 삭제 하시겠습니까?", "", False) = DialogResult.No Then Exit Sub
+
+        If modMain_define.gDB.ExecuteNonQuery("DELETE FROM " & sTable & " WHERE code = " & aRow.Cells(sCodeCol).Value) <= 0 Then
+            MyMsg("자료를 삭제 할 수 없습니다." & ControlChars.NewLine &
+                  "참조자료가 존재하거나, 삭제도중 오류가 발생했습니다.", "")
+        Else
+            dg.Rows.Remove(aRow)
+        End If
+    End Sub
+
+#End Region
+
+#Region "대여이력"
+
+    Private Sub Refresh_Detail_Lend(ByVal sCode As String)
+        Refresh_Sheet_Row_Lend("a.asetcode =" & sCode, Nothing)
+    End Sub
+
+    ' With no rowIndex the grid is reloaded with every row found; otherwise the one row is written
+    ' at rowIndex (-1 appends it).
+    Private Sub Refresh_Sheet_Row_Lend(ByVal sWhere As String, ByVal rowIndex As Integer?)
+        Dim sSQL As String = ""
+
+        sSQL &= "SELECT a.code AS l_code, a.regdate AS l_regdate, a.regbigo AS l_regbigo"
+        sSQL &= ", a.enddate AS l_enddate, a.endbigo AS l_endbigo"
+        sSQL &= ", u1.username AS l_username, c.compname AS l_compname, u2.username AS l_reguname"
+        sSQL &= ", a.asetcode AS l_asetcode"
+        sSQL &= " FROM asset_lend AS a"
+        sSQL &= " LEFT JOIN local_user AS u1 ON a.usercode = u1.code"
+        sSQL &= " LEFT JOIN local_user AS u2 ON a.reg_ucode = u2.code"
+        sSQL &= " LEFT JOIN customer AS c ON a.custcode = c.code"
+        sSQL &= " WHERE " & sWhere
+        sSQL &= " ORDER BY a.regdate, a.code"
+
+        If rowIndex.HasValue Then
+            SqlToDataGrid(modMain_define.gDB, sSQL, Me.dgLend, rowIndex.Value, "")
+        Else
+            SqlToDataGrid(modMain_define.gDB, sSQL, Me.dgLend, "")
+        End If
+    End Sub
+
+    Private Sub btnDataLendAdd_Click(sender As Object, e As EventArgs) Handles btnDataLendAdd.Click
+        DataLendAddNew()
+    End Sub
+
+    Private Sub DataLendAddNew()
+        If Me.dgList.CurrentRow Is Nothing Then
+            MyMsg("자산 선택후 대여등록이 가능합니다.", "")
+            Exit Sub
+        End If
+
+        Dim assetCode As String = Me.dgList.Item("code", Me.dgList.CurrentRow.Index).Value
+        Dim assetStatus As String = modMain_define.gDB.ExecuteScalar("SELECT usestat FROM assets WHERE code = " & assetCode)
+        ' As with repairs: a lend needs usestat 0, or 11 with no open lend (an empty enddate).
+        If assetStatus <> 0 AndAlso Not (assetStatus = 11 AndAlso modMain_define.gDB.GetRowCount("asset_lend", "asetcode = " & assetCode & " AND enddate = ''") = 0) Then
+            MyMsg("자산의 사용상태가 [사용]인 경우만 대여가 가능합니다." & ControlChars.NewLine &
+                  "현재상태는 [" & GetAssetStateName(assetStatus) & "]입니다.", "")
+            Exit Sub
+        End If
+
+        ShowSaveFormLend(modMain_define.enmSaveMode.SM_ADDNEW, "\;" & assetCode)
+    End Sub
+
+    Private Function ShowSaveFormLend(ByVal eSaveMode As modMain_define.enmSaveMode, ByVal sParam As String) As Boolean
+        Using f As New frmAssetLendSave(eSaveMode, sParam)
+            AddHandler f.OnSaved, AddressOf EventSavedRowLend
+            If f.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
+                Me.dgLend.Select()
+                Return True
+            Else
+                Return False
+            End If
+        End Using
+    End Function
+
+    Private Sub EventSavedRowLend(eSaveMode As modMain_define.enmSaveMode, frm As System.Windows.Forms.Form, iChangedStateCode As Integer, sChangedStateName As String)
+        Dim f As frmAssetLendSave = frm
+        Select Case eSaveMode
+            Case modMain_define.enmSaveMode.SM_ADDNEW : Call Refresh_Sheet_Row_Lend("a.code =" & f.txtCode.Text, -1)
+            Case modMain_define.enmSaveMode.SM_EDIT : Call Refresh_Sheet_Row_Lend("a.code =" & f.txtCode.Text, Me.dgLend.CurrentRow.Index)
+        End Select
+        ' SM_VIEW leaves the repair grid alone; the repair handler refreshes the history and
+        ' recolours the list row on a state change.
+        Call EventSavedRowRepair(modMain_define.enmSaveMode.SM_VIEW, Nothing, iChangedStateCode, sChangedStateName)
+    End Sub
+
+    Private Sub btnDataLendEdit_Click(sender As Object, e As EventArgs) Handles btnDataLendEdit.Click
+        Call DataLendEdit("S")
+    End Sub
+
+    Private Sub btnDataLendEnd_Click(sender As Object, e As EventArgs) Handles btnDataLendEnd.Click
+        Call DataLendEdit("E")
+    End Sub
+
+    Private Sub DataLendEdit(updateSection As String)
+        Dim aRow As DataGridViewRow = Me.dgLend.CurrentRow
+
+        If aRow Is Nothing Then
+            MyMsg("수정할 자료를 먼저 선택해주세요.", "")
+            Exit Sub
+        End If
+
+        ShowSaveFormLend(modMain_define.enmSaveMode.SM_EDIT, aRow.Cells("l_code").Value.ToString & "\;" & "\;" & updateSection)
+    End Sub
+
+    Private Sub btnDataLendDel_Click(sender As Object, e As EventArgs) Handles btnDataLendDel.Click
+        DeleteDetailRow(Me.dgLend, "l_code", "asset_lend", "대여내역")
+    End Sub
+
+    Private Sub dgLend_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgLend.CellDoubleClick
+        If e.RowIndex >= 0 Then
+            Me.btnDataLendEdit.PerformClick()
+        End If
+    End Sub
+
+    Private Sub dgLend_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dgLend.KeyDown
+        Select Case e.KeyCode
+            Case Keys.Enter, Keys.Return : e.Handled = True : Call Me.btnDataLendEdit.PerformClick()
+            Case Keys.F4 : Call Me.btnDataLendDel.PerformClick()
+        End Select
+    End Sub
+
+#End Region
+
+#Region "일정/메모"
+
+    Private Sub Refresh_Detail_Memo(ByVal sCode As String)
+        Refresh_Sheet_Row_Memo("a.asetcode =" & sCode, Nothing)
+    End Sub
+
+    Private Sub Refresh_Sheet_Row_Memo(ByVal sWhere As String, ByVal rowIndex As Integer?)
+        Dim sSQL As String = ""
+
+        sSQL &= "SELECT a.code AS m_code, a.regdate AS m_regdate, a.bigo AS m_bigo, u.username AS m_username"
+        sSQL &= " FROM asset_memo AS a"
+        sSQL &= " LEFT JOIN local_user AS u ON a.reg_ucode = u.code"
+        sSQL &= " WHERE " & sWhere
+        sSQL &= " ORDER BY a.regdate, a.code"
+
+        If rowIndex.HasValue Then
+            SqlToDataGrid(modMain_define.gDB, sSQL, Me.dgMemo, rowIndex.Value, "")
+        Else
+            SqlToDataGrid(modMain_define.gDB, sSQL, Me.dgMemo, "")
+        End If
+    End Sub
+
+    Private Sub btnDataMemoAdd_Click(sender As Object, e As EventArgs) Handles btnDataMemoAdd.Click
+        If Me.dgList.CurrentRow Is Nothing Then
+            MyMsg("자산 선택후 메모등록이 가능합니다.", "")
+            Exit Sub
+        End If
+
+        ShowSaveFormMemo(modMain_define.enmSaveMode.SM_ADDNEW, "\;" & Me.dgList.Item("code", Me.dgList.CurrentRow.Index).Value)
+    End Sub
+
+    Private Sub btnDataMemoEdit_Click(sender As Object, e As EventArgs) Handles btnDataMemoEdit.Click
+        Dim aRow As DataGridViewRow = Me.dgMemo.CurrentRow
+
+        If aRow Is Nothing Then
+            MyMsg("수정할 자료를 먼저 선택해주세요.", "")
+            Exit Sub
+        End If
+
+        ' frmAssetMemoSave takes the memo code first and the asset code second.
+        ShowSaveFormMemo(modMain_define.enmSaveMode.SM_EDIT, aRow.Cells("m_code").Value.ToString & "\;" & Me.dgList.Item("code", Me.dgList.CurrentRow.Index).Value)
+    End Sub
+
+    Private Function ShowSaveFormMemo(ByVal eSaveMode As modMain_define.enmSaveMode, ByVal sParam As String) As Boolean
+        Using f As New frmAssetMemoSave(eSaveMode, sParam)
+            AddHandler f.OnSaved, AddressOf EventSavedRowMemo
+            If f.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
+                Me.dgMemo.Select()
+                Return True
+            Else
+                Return False
+            End If
+        End Using
+    End Function
+
+    Private Sub EventSavedRowMemo(eSaveMode As modMain_define.enmSaveMode, frm As System.Windows.Forms.Form)
+        Dim f As frmAssetMemoSave = frm
+        Select Case eSaveMode
+            Case modMain_define.enmSaveMode.SM_ADDNEW : Call Refresh_Sheet_Row_Memo("a.code =" & f.txtCode.Text, -1)
+            Case modMain_define.enmSaveMode.SM_EDIT : Call Refresh_Sheet_Row_Memo("a.code =" & f.txtCode.Text, Me.dgMemo.CurrentRow.Index)
+        End Select
+    End Sub
+
+    Private Sub btnDataMemoDel_Click(sender As Object, e As EventArgs) Handles btnDataMemoDel.Click
+        DeleteDetailRow(Me.dgMemo, "m_code", "asset_memo", "메모")
+    End Sub
+
+    Private Sub dgMemo_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgMemo.CellDoubleClick
+        If e.RowIndex >= 0 Then
+            Me.btnDataMemoEdit.PerformClick()
+        End If
+    End Sub
+
+    Private Sub dgMemo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dgMemo.KeyDown
+        Select Case e.KeyCode
+            Case Keys.Enter, Keys.Return : e.Handled = True : Call Me.btnDataMemoEdit.PerformClick()
+            Case Keys.F4 : Call Me.btnDataMemoDel.PerformClick()
+        End Select
+    End Sub
+
 #End Region
 
 #End Region

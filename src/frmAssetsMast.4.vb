@@ -225,6 +225,53 @@ Partial Public Class frmAssetsMast
 	Private Sub BarCodePrint_CmdTest()
 	End Sub
 
+	' Opens SerialPort1 on the port, speed and model saved by frmOptionsPC.
+	Private Function BarCodePrint_PortOpen() As Boolean
+		m_sBarcodePrintModel = GetLocalSetting("BarCodePrint_Model", "")
+		Dim sPort As String = GetLocalSetting("BarCodePrint_Port", "")
+		If m_sBarcodePrintModel = "" OrElse sPort = "" Then
+			MyMsg("환경설정(개별)에서 바코드 프린터의 모델과 포트를 먼저 설정해주십시요.", "")
+			Return False
+		End If
+		Try
+			If SerialPort1.IsOpen Then SerialPort1.Close()
+			SerialPort1.PortName = sPort
+			SerialPort1.BaudRate = CInt(GetLocalSetting("BarCodePrint_BaudRate", "9600"))
+			SerialPort1.Open()
+		Catch ex As Exception
+			MyMsg("바코드 프린터 포트(" & sPort & ")를 열 수 없습니다." & ControlChars.NewLine & ex.Message, "")
+			Return False
+		End Try
+		Return True
+	End Function
+
+	' Sends the label size, gap and print direction for the model.
+	Private Sub BarCodePrint_CmdInit()
+		Dim LabelW As Integer = CInt(GetLocalSetting("BarCodePrint_LabelWidth", "50"))
+		Dim LabelH As Integer = CInt(GetLocalSetting("BarCodePrint_LabelHeight", "30"))
+		Dim LabelGap As Integer = CInt(GetLocalSetting("BarCodePrint_LabelGap", "3"))
+		Dim bReverse As Boolean = GetLocalSetting("BarCodePrint_Reverse", "0") = "1"
+		Dim cmdstr As String = ""
+
+		Select Case m_sBarcodePrintModel
+			Case "TTP-243"
+				cmdstr = cmdstr & "SIZE " & LabelW & " mm," & LabelH & " mm" & vbNewLine
+				cmdstr = cmdstr & "GAP " & LabelGap & " mm,0 mm" & vbNewLine
+				cmdstr = cmdstr & "DIRECTION " & IIf(bReverse, "1", "0") & vbNewLine
+			Case "SLP-T400"
+				cmdstr = cmdstr & "SW" & (LabelW * 8) & vbNewLine
+				cmdstr = cmdstr & "SL" & (LabelH * 8) & "," & (LabelGap * 8) & ",G" & vbNewLine
+				cmdstr = cmdstr & "SO" & IIf(bReverse, "B", "T") & vbNewLine
+		End Select
+
+		Dim bytes() As Byte = Encoding.GetEncoding(51949).GetBytes(cmdstr)
+		SerialPort1.Write(bytes, 0, bytes.Length)
+	End Sub
+
+	Private Sub BarCodePrint_PortClose()
+		If SerialPort1.IsOpen Then SerialPort1.Close()
+	End Sub
+
 	''' <summary>
 	''' Prints every ticked row in grid order, then closes the port.
 	''' </summary>

@@ -83,9 +83,9 @@ Partial Public Class frmAssetsMast
             ' tick highlight.
             Dim stat As enmAssetStatType = dgList.Item("usestat", irow).Value
             Select Case stat
-                Case enmAssetStatType.EnginCanReturn, enmAssetStatType.AddManaged, enmAssetStatType.InstallBefore
+                Case enmAssetStatType.CD_REPAIR, enmAssetStatType.CD_LEND, enmAssetStatType.CD_NOTUSE
                     dgList.Rows(irow).DefaultCellStyle.BackColor = Color.GreenYellow
-                Case enmAssetStatType.JobComplete, enmAssetStatType.ReturnComplete
+                Case enmAssetStatType.CD_LOSS, enmAssetStatType.CD_DEL
                     dgList.Rows(irow).DefaultCellStyle.BackColor = Color.Coral
                 Case Else
                     dgList.Rows(irow).DefaultCellStyle = Nothing

@@ -206,6 +206,9 @@ Public Class frmDepreMast
                 RemoveHandler .SelectionChangeCommitted, AddressOf cboOnSelectionChangeCommitted
                 AddHandler .SelectionChangeCommitted, AddressOf cboOnSelectionChangeCommitted
             End With
+        ElseIf TypeOf e.Control Is DataGridViewTextBoxEditingControl Then
+            RemoveHandler e.Control.Validating, AddressOf TxtOnValidating
+            AddHandler e.Control.Validating, AddressOf TxtOnValidating
         End If
 
     End Sub

@@ -173,6 +173,7 @@ Public Class FrmLogin
     Private Sub FrmLogin_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If DialogResult = Windows.Forms.DialogResult.Yes Then
             frmMain.Show()
+            If GetLocalSetting("Login_IntroMsgSkip", "False") <> "True" Then frmIntroMsg.Show(frmMain)
             Exit Sub
         End If
         Dim arrForms As New List(Of Form)

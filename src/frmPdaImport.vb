@@ -95,7 +95,7 @@ Public Class frmPdaImport
             ' 2. 고정자산 정보 업데이트
             '-----------------------------------------------------------------------------------------
             nCount = 0
-            SQL = "SELECT a.code, a.usestat, c001.cdname AS usestat_name"
+            SQL = "SELECT a.code, a.assetname, a.usestat, c001.cdname AS usestat_name"
             SQL &= ", a.zonecode, cz.cdname AS zonename, a.usercode, uu.username"
             SQL &= " FROM assets a"
             ' With an INNER JOIN, a PDA asset whose zonecode is missing from codetree is never

@@ -120,7 +120,8 @@ Public Class frmPdaRegist
         ' Single quotes are doubled so the ID stays inside the quoted SQL literal.
         lCount = gDB.GetRowCount("pda_regist", "pda_key='" & Replace(txtPdaID.Text, "'", "''") & "'")
 
-        If g_iPDALicense <= lCount Then
+        ' The licence limits the devices that are active now, as in InitControls.
+        If g_iPDALicense <= gDB.GetRowCount("pda_regist", "reg_status = 1") Then
             MyMsg("PDA등록 가능수를 초과하였습니다." & vbNewLine _
                 & "PDA 사용 라이센스를 추가 구매 하셔야 가능합니다." & vbNewLine & vbNewLine _
                 & "문의: 1500-0000", "")

@@ -1,5 +1,4 @@
 Imports AMS
-Namespace Global.DRADEREX
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frmItemSave
     Inherits System.Windows.Forms.Form
@@ -212,4 +211,3 @@ Partial Class frmItemSave
     Friend WithEvents chkContinue As System.Windows.Forms.CheckBox
 
 End Class
-End Namespace

@@ -6,7 +6,6 @@ Imports mjCtlDataGridView.clsDGV
 Imports mjCtlFunc
 Imports mjForms
 
-Namespace Global.DRADEREX
 Public Class frmItemSave
 
 #Region " FIELD & CONSTRUCTOR "
@@ -310,4 +309,3 @@ Public Class frmItemSave
     End Sub
 #End Region
 End Class
-End Namespace
