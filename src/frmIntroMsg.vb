@@ -10,6 +10,7 @@ Public Class frmIntroMsg
 
 
     Private Sub frmIntroMsg_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.BackgroundImage = Image.FromFile(".\image\SoftwareInfoMsg.jpg")
+        ' Read through the file API, which also maps the backslash path under Mono.
+        Me.BackgroundImage = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(".\image\SoftwareInfoMsg.jpg")))
     End Sub
 End Class

@@ -18,9 +18,11 @@ Public Class frmMain
                 ' The tab and the form point at each other through Tag. A form whose Tag is
                 ' Nothing is being activated for the first time and gets a new tab here.
                 newTab.Tag = Me.ActiveMdiChild
+                ' The form's Tag is set before the tab is selected: selecting it activates the form
+                ' again, and that activation must find the tab.
+                Me.ActiveMdiChild.Tag = newTab
                 newTab.Parent = tabForms
                 tabForms.SelectedTab = newTab
-                Me.ActiveMdiChild.Tag = newTab
                 ' The handler is added only on first activation, so each form disposes exactly one
                 ' tab when it closes.
                 AddHandler Me.ActiveMdiChild.FormClosed, AddressOf ActiveMdiChild_FormClosed

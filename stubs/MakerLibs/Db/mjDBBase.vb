@@ -26,10 +26,12 @@ Namespace Global.mjDBLibBase
             Console.Error.WriteLine(Me.GetType.Name & "." & sWhere & ": " & ex.Message & If(sSQL = "", "", " [" & sSQL & "]"))
         End Sub
 
+        Protected Overridable ReadOnly Property OneReaderOnly As Boolean = True
+
         Protected Function NewCommand(ByVal sSQL As String) As DbCommand
             If m_Conn Is Nothing Then Throw New InvalidOperationException("The database is not open.")
-            If m_Reader IsNot Nothing AndAlso Not m_Reader.IsClosed Then m_Reader.Close()
-            m_Reader = Nothing
+            ' MySQL allows one open reader per connection; SQLite allows several.
+            If OneReaderOnly AndAlso m_Reader IsNot Nothing AndAlso Not m_Reader.IsClosed Then m_Reader.Close()
             Dim cmd As DbCommand = m_Conn.CreateCommand()
             cmd.CommandText = sSQL
             Return cmd

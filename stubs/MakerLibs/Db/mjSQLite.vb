@@ -26,6 +26,8 @@ Namespace Global.mjDBLibSQLite
             Return New SQLiteDataAdapter(DirectCast(cmd, SQLiteCommand))
         End Function
 
+        Protected Overrides ReadOnly Property OneReaderOnly As Boolean = False
+
         Protected Overrides ReadOnly Property LastInsertIdSQL As String
             Get
                 Return "SELECT last_insert_rowid()"

@@ -1,0 +1,22 @@
+#!/usr/bin/env bash
+# Installs what is missing (Debian's mono-complete, xvfb, mariadb-server, socat), builds the program, the
+# maker-library stand-ins, the vendor server stand-in and the tests, then runs the tests under Xvfb against
+# a fresh test database.
+set -euo pipefail
+cd "$(dirname "$0")"
+if ! command -v mono >/dev/null || ! command -v xvfb-run >/dev/null || ! command -v mariadb >/dev/null || ! command -v socat >/dev/null; then
+  apt-get update -qq
+  DEBIAN_FRONTEND=noninteractive apt-get install -y -qq mono-complete xvfb xauth mariadb-server socat >/dev/null
+fi
+export MONO_IOMAP=all
+dotnet build -nologo -v q -clp:ErrorsOnly stubs/VendorServer/VendorServer.vbproj
+dotnet build -nologo -v q -clp:ErrorsOnly tests/AMS.Tests.vbproj
+out=tests/bin/Debug
+bash db-setup.sh >/dev/null
+export AMS_TEST_DB=${AMS_TEST_DB:-amstest}
+mariadb -e "DROP DATABASE IF EXISTS $AMS_TEST_DB"
+bash db-setup.sh "$AMS_TEST_DB" "$AMS_TEST_DB" ""
+rm -f "$out/DBS/AppConfig.xml"
+. stubs/standins.sh "$out"
+cd "$out"
+xvfb-run -a mono xunit.console.exe AMS.Tests.dll -noshadow -parallel none "$@"
