@@ -198,7 +198,12 @@ Public Class ucFindBox
     ''' Focus entering the control is handed to the text box.
     ''' </summary>
     Private Sub ucFindBox_Enter(sender As Object, e As EventArgs) Handles MyBase.Enter
+        ' Mono raises Enter again while the text box is being selected.
+        Static bEntering As Boolean
+        If bEntering Then Exit Sub
+        bEntering = True
         txtFind.Select()
+        bEntering = False
     End Sub
 
     Private Sub ucFindBox_Resize(sender As Object, e As EventArgs) Handles MyBase.Resize
