@@ -694,7 +694,7 @@ Partial Public Class frmAssetsMast
         End If
         If MyYesNo("선택한 " & sTitle & "을(를) 정말로 삭제 하시겠습니까?", "", False) = DialogResult.No Then Exit Sub
 
-        If modMain_define.gDB.ExecuteNonQuery("DELETE FROM " & sTable & " WHERE code = " & aRow.Cells(sCodeCol).Value) <= 0 Then
+        If modMain_define.gDB.ExecuteNonQuery("DELETE FROM " & sTable & " WHERE code = @p0", aRow.Cells(sCodeCol).Value) <= 0 Then
             MyMsg("자료를 삭제 할 수 없습니다." & ControlChars.NewLine &
                   "참조자료가 존재하거나, 삭제도중 오류가 발생했습니다.", "")
         Else
@@ -744,7 +744,7 @@ Partial Public Class frmAssetsMast
         End If
 
         Dim assetCode As String = Me.dgList.Item("code", Me.dgList.CurrentRow.Index).Value
-        Dim assetStatus As String = modMain_define.gDB.ExecuteScalar("SELECT usestat FROM assets WHERE code = " & assetCode)
+        Dim assetStatus As String = modMain_define.gDB.ExecuteScalar("SELECT usestat FROM assets WHERE code = @p0", assetCode)
         ' As with repairs: a lend needs usestat 0, or 11 with no open lend (an empty enddate).
         If assetStatus <> 0 AndAlso Not (assetStatus = 11 AndAlso modMain_define.gDB.GetRowCount("asset_lend", "asetcode = " & assetCode & " AND enddate = ''") = 0) Then
             MyMsg("자산의 사용상태가 [사용]인 경우만 대여가 가능합니다." & ControlChars.NewLine &

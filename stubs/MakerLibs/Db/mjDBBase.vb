@@ -28,12 +28,19 @@ Namespace Global.mjDBLibBase
 
         Protected Overridable ReadOnly Property OneReaderOnly As Boolean = True
 
-        Protected Function NewCommand(ByVal sSQL As String) As DbCommand
+        ' Values given after the SQL are bound in order to @p0, @p1, ...
+        Protected Function NewCommand(ByVal sSQL As String, ByVal ParamArray args() As Object) As DbCommand
             If m_Conn Is Nothing Then Throw New InvalidOperationException("The database is not open.")
             ' MySQL allows one open reader per connection; SQLite allows several.
             If OneReaderOnly AndAlso m_Reader IsNot Nothing AndAlso Not m_Reader.IsClosed Then m_Reader.Close()
             Dim cmd As DbCommand = m_Conn.CreateCommand()
             cmd.CommandText = sSQL
+            For i As Integer = 0 To args.Length - 1
+                Dim p As DbParameter = cmd.CreateParameter()
+                p.ParameterName = "@p" & i
+                p.Value = If(args(i), DBNull.Value)
+                cmd.Parameters.Add(p)
+            Next
             Return cmd
         End Function
 
@@ -69,9 +76,9 @@ Namespace Global.mjDBLibBase
         End Property
 
         ''' <summary>Rows affected, or -1 on error.</summary>
-        Public Function ExecuteNonQuery(ByVal sSQL As String) As Integer
+        Public Function ExecuteNonQuery(ByVal sSQL As String, ByVal ParamArray args() As Object) As Integer
             Try
-                Using cmd As DbCommand = NewCommand(sSQL)
+                Using cmd As DbCommand = NewCommand(sSQL, args)
                     Return cmd.ExecuteNonQuery()
                 End Using
             Catch ex As Exception
@@ -93,9 +100,9 @@ Namespace Global.mjDBLibBase
         End Function
 
         ''' <summary>First column of the first row; Nothing for no row, DBNull or an error.</summary>
-        Public Function ExecuteScalar(ByVal sSQL As String) As Object
+        Public Function ExecuteScalar(ByVal sSQL As String, ByVal ParamArray args() As Object) As Object
             Try
-                Using cmd As DbCommand = NewCommand(sSQL)
+                Using cmd As DbCommand = NewCommand(sSQL, args)
                     Dim o As Object = cmd.ExecuteScalar()
                     If IsDBNull(o) Then Return Nothing
                     Return o
@@ -106,9 +113,9 @@ Namespace Global.mjDBLibBase
             End Try
         End Function
 
-        Public Function GetDataTable(ByVal sSQL As String) As DataTable
+        Public Function GetDataTable(ByVal sSQL As String, ByVal ParamArray args() As Object) As DataTable
             Try
-                Using cmd As DbCommand = NewCommand(sSQL), da As DbDataAdapter = NewAdapter(cmd)
+                Using cmd As DbCommand = NewCommand(sSQL, args), da As DbDataAdapter = NewAdapter(cmd)
                     Dim dt As New DataTable
                     da.Fill(dt)
                     Return dt
