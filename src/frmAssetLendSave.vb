@@ -61,7 +61,7 @@ Public Class frmAssetLendSave
         mFormData.Code = sCode
         txtCode.Text = mFormData.Code
 
-        Dim dt As DataTable = gDB.GetDataTable("SELECT * FROM " & TBL_NAME & " WHERE code=" & Val(mFormData.Code))
+        Dim dt As DataTable = gDB.GetDataTable("SELECT * FROM " & TBL_NAME & " WHERE code=@p0", Val(mFormData.Code))
         If dt Is Nothing OrElse dt.Rows.Count < 1 Then
             Call MyMsg("데이터를 찾을 수 없습니다.", "")
             Return False
@@ -118,7 +118,7 @@ Public Class frmAssetLendSave
 
     '자산 사용상태 변경 (현재 상태가 eFrom 일때만), 변경된 상태코드 또는 -1
     Private Function ChangeAssetState(ByVal eFrom As enmAssetStatType, ByVal eTo As enmAssetStatType) As Integer
-        If gDB.ExecuteNonQuery("UPDATE assets SET usestat=" & eTo & " WHERE code=" & Val(m_sAssetCode) & " AND usestat=" & eFrom) <= 0 Then
+        If gDB.ExecuteNonQuery("UPDATE assets SET usestat=@p0 WHERE code=@p1 AND usestat=@p2", CInt(eTo), Val(m_sAssetCode), CInt(eFrom)) <= 0 Then
             Return -1
         End If
         Call AssetHistorySave(Val(m_sAssetCode), "사용상태 변경", GetAssetStateName(eFrom), GetAssetStateName(eTo))
@@ -131,14 +131,14 @@ Public Class frmAssetLendSave
 
         sSql = "INSERT INTO " & TBL_NAME
         sSql = sSql & " (asetcode, regdate, usercode, custcode, regbigo, reg_ucode)"
-        sSql = sSql & " VALUES (" & Val(m_sAssetCode)
-        sSql = sSql & ",'" & dtpDate.Text & "'"                             '대여일자
-        sSql = sSql & ",'" & gDB.CnvSQLData(fbUser.Code) & "'"              '대여자
-        sSql = sSql & ",'" & gDB.CnvSQLData(fbCust.Code) & "'"              '대여업체
-        sSql = sSql & ",'" & gDB.CnvSQLData(txtBigo.Text) & "'"             '대여메모
-        sSql = sSql & ",'" & gDB.CnvSQLData(g_LoginUser.UserCode) & "'"     '담당자
+        sSql = sSql & " VALUES (@p0"
+        sSql = sSql & ",@p1"                                                '대여일자
+        sSql = sSql & ",@p2"                                                '대여자
+        sSql = sSql & ",@p3"                                                '대여업체
+        sSql = sSql & ",@p4"                                                '대여메모
+        sSql = sSql & ",@p5"                                                '담당자
         sSql = sSql & ")"
-        If gDB.ExecuteNonQuery(sSql) <= 0 Then
+        If gDB.ExecuteNonQuery(sSql, Val(m_sAssetCode), dtpDate.Text, fbUser.Code, fbCust.Code, txtBigo.Text, g_LoginUser.UserCode) <= 0 Then
             Call MyMsg("수정된 내용이 없거나, 자료저장을 실패하였습니다.", "")
             Return False
         End If
@@ -155,17 +155,18 @@ Public Class frmAssetLendSave
 
         sSql = "UPDATE " & TBL_NAME & " SET"
         If m_bEnd Then
-            sSql = sSql & " enddate='" & dtpEndDate.Text & "'"                      '반납일자
-            sSql = sSql & ",endbigo='" & gDB.CnvSQLData(txtEndBigo.Text) & "'"      '반납메모
+            sSql = sSql & " enddate=@p2"                                            '반납일자
+            sSql = sSql & ",endbigo=@p3"                                            '반납메모
         Else
-            sSql = sSql & " regdate='" & dtpDate.Text & "'"                         '대여일자
-            sSql = sSql & ",usercode='" & gDB.CnvSQLData(fbUser.Code) & "'"         '대여자
-            sSql = sSql & ",custcode='" & gDB.CnvSQLData(fbCust.Code) & "'"         '대여업체
-            sSql = sSql & ",regbigo='" & gDB.CnvSQLData(txtBigo.Text) & "'"         '대여메모
+            sSql = sSql & " regdate=@p2"                                            '대여일자
+            sSql = sSql & ",usercode=@p4"                                           '대여자
+            sSql = sSql & ",custcode=@p5"                                           '대여업체
+            sSql = sSql & ",regbigo=@p3"                                            '대여메모
         End If
-        sSql = sSql & ",reg_ucode='" & gDB.CnvSQLData(g_LoginUser.UserCode) & "'"   '담당자
-        sSql = sSql & " WHERE code=" & Val(mFormData.Code)
-        If gDB.ExecuteNonQuery(sSql) <= 0 Then
+        sSql = sSql & ",reg_ucode=@p0"                                              '담당자
+        sSql = sSql & " WHERE code=@p1"
+        If gDB.ExecuteNonQuery(sSql, g_LoginUser.UserCode, Val(mFormData.Code), _
+                If(m_bEnd, dtpEndDate.Text, dtpDate.Text), If(m_bEnd, txtEndBigo.Text, txtBigo.Text), fbUser.Code, fbCust.Code) <= 0 Then
             Call MyMsg("수정된 내용이 없거나, 자료저장을 실패하였습니다.", "")
             Return False
         End If

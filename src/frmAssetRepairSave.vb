@@ -60,7 +60,7 @@ Public Class frmAssetRepairSave
         mFormData.Code = sCode
         txtCode.Text = mFormData.Code
 
-        Dim dt As DataTable = gDB.GetDataTable("SELECT * FROM " & TBL_NAME & " WHERE code=" & Val(mFormData.Code))
+        Dim dt As DataTable = gDB.GetDataTable("SELECT * FROM " & TBL_NAME & " WHERE code=@p0", Val(mFormData.Code))
         If dt Is Nothing OrElse dt.Rows.Count < 1 Then
             Call MyMsg("데이터를 찾을 수 없습니다.", "")
             Return False
@@ -115,7 +115,7 @@ Public Class frmAssetRepairSave
 
     '자산 사용상태 변경 (현재 상태가 eFrom 일때만), 변경된 상태코드 또는 -1
     Private Function ChangeAssetState(ByVal eFrom As enmAssetStatType, ByVal eTo As enmAssetStatType) As Integer
-        If gDB.ExecuteNonQuery("UPDATE assets SET usestat=" & eTo & " WHERE code=" & Val(m_sAssetCode) & " AND usestat=" & eFrom) <= 0 Then
+        If gDB.ExecuteNonQuery("UPDATE assets SET usestat=@p0 WHERE code=@p1 AND usestat=@p2", CInt(eTo), Val(m_sAssetCode), CInt(eFrom)) <= 0 Then
             Return -1
         End If
         Call AssetHistorySave(Val(m_sAssetCode), "사용상태 변경", GetAssetStateName(eFrom), GetAssetStateName(eTo))
@@ -128,13 +128,13 @@ Public Class frmAssetRepairSave
 
         sSql = "INSERT INTO " & TBL_NAME
         sSql = sSql & " (asetcode, regdate, regbigo, custcode, reg_ucode)"
-        sSql = sSql & " VALUES (" & Val(m_sAssetCode)
-        sSql = sSql & ",'" & dtpDate.Text & "'"                             '요청일자
-        sSql = sSql & ",'" & gDB.CnvSQLData(txtBigo.Text) & "'"             '요청내용
-        sSql = sSql & ",'" & gDB.CnvSQLData(fbCust.Code) & "'"              '수리업체
-        sSql = sSql & ",'" & gDB.CnvSQLData(g_LoginUser.UserCode) & "'"     '담당자
+        sSql = sSql & " VALUES (@p0"
+        sSql = sSql & ",@p1"                                                '요청일자
+        sSql = sSql & ",@p2"                                                '요청내용
+        sSql = sSql & ",@p3"                                                '수리업체
+        sSql = sSql & ",@p4"                                                '담당자
         sSql = sSql & ")"
-        If gDB.ExecuteNonQuery(sSql) <= 0 Then
+        If gDB.ExecuteNonQuery(sSql, Val(m_sAssetCode), dtpDate.Text, txtBigo.Text, fbCust.Code, g_LoginUser.UserCode) <= 0 Then
             Call MyMsg("수정된 내용이 없거나, 자료저장을 실패하였습니다.", "")
             Return False
         End If
@@ -151,17 +151,18 @@ Public Class frmAssetRepairSave
 
         sSql = "UPDATE " & TBL_NAME & " SET"
         If m_bEnd Then
-            sSql = sSql & " enddate='" & dtpEndDate.Text & "'"                      '수리일자
-            sSql = sSql & ",endbigo='" & gDB.CnvSQLData(txtEndBigo.Text) & "'"      '수리내용
-            sSql = sSql & ",amount=" & txtAmount.Value                              '수리금액
+            sSql = sSql & " enddate=@p3"                                            '수리일자
+            sSql = sSql & ",endbigo=@p4"                                            '수리내용
+            sSql = sSql & ",amount=@p5"                                             '수리금액
         Else
-            sSql = sSql & " regdate='" & dtpDate.Text & "'"                         '요청일자
-            sSql = sSql & ",regbigo='" & gDB.CnvSQLData(txtBigo.Text) & "'"         '요청내용
+            sSql = sSql & " regdate=@p3"                                            '요청일자
+            sSql = sSql & ",regbigo=@p4"                                            '요청내용
         End If
-        sSql = sSql & ",custcode='" & gDB.CnvSQLData(fbCust.Code) & "'"             '수리업체
-        sSql = sSql & ",reg_ucode='" & gDB.CnvSQLData(g_LoginUser.UserCode) & "'"   '담당자
-        sSql = sSql & " WHERE code=" & Val(mFormData.Code)
-        If gDB.ExecuteNonQuery(sSql) <= 0 Then
+        sSql = sSql & ",custcode=@p0"                                               '수리업체
+        sSql = sSql & ",reg_ucode=@p1"                                              '담당자
+        sSql = sSql & " WHERE code=@p2"
+        If gDB.ExecuteNonQuery(sSql, fbCust.Code, g_LoginUser.UserCode, Val(mFormData.Code), _
+                If(m_bEnd, dtpEndDate.Text, dtpDate.Text), If(m_bEnd, txtEndBigo.Text, txtBigo.Text), txtAmount.Value) <= 0 Then
             Call MyMsg("수정된 내용이 없거나, 자료저장을 실패하였습니다.", "")
             Return False
         End If

@@ -84,9 +84,9 @@ Public Class frmUserSave
 		sSql = ""
 		sSql &= "SELECT *"
 		sSql &= " FROM " & TBL_NAME
-		sSql &= " WHERE code ='" & gDB.CnvSQLData(mFormData.Code) & "'"
+		sSql &= " WHERE code =@p0"
 
-		oDS = gDB.GetDataTable(sSql)
+		oDS = gDB.GetDataTable(sSql, mFormData.Code)
 		If oDS Is Nothing OrElse oDS.Rows.Count < 1 Then
 			Call modCommon.MyMsg("데이터를 찾을 수 없습니다.", "")
 			Return False
@@ -196,21 +196,11 @@ Public Class frmUserSave
 		sSql &= " (code, username, loginid, loginpwd, deptcode, jobclass, telno1, hpno, email, bigo, reg_ucode, authcode)"
 		sSql &= " VALUES ("
 
-		sSql &= " '" & sSeq & "'"
-		sSql &= ",'" & gDB.CnvSQLData(Me.txtName.Text) & "'"
-		sSql &= ",'" & gDB.CnvSQLData(Me.txtLoginID.Text) & "'"
-		sSql &= ",'" & gDB.CnvSQLData(Me.txtPwd.Text) & "'"
-		sSql &= ",'" & gDB.CnvSQLData(Me.fbDept.Code) & "'"
-		sSql &= ",'" & gDB.CnvSQLData(Me.txtJobClass.Text) & "'"
-		sSql &= ",'" & gDB.CnvSQLData(Me.txtTel.Text) & "'"
-		sSql &= ",'" & gDB.CnvSQLData(Me.txtHp.Text) & "'"
-		sSql &= ",'" & gDB.CnvSQLData(Me.txtEMail.Text) & "'"
-		sSql &= ",'" & gDB.CnvSQLData(Me.txtBigo.Text) & "'"
-		sSql &= ",'" & g_LoginUser.UserCode & "'"
-		sSql &= ",'" & gDB.CnvSQLData(GetAuthCode()) & "'"
+		sSql &= " @p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10, @p11"
 		sSql &= ")"
 
-		If gDB.ExecuteNonQuery(sSql) <= 0 Then
+		If gDB.ExecuteNonQuery(sSql, sSeq, Me.txtName.Text, Me.txtLoginID.Text, Me.txtPwd.Text, Me.fbDept.Code, Me.txtJobClass.Text, _
+				Me.txtTel.Text, Me.txtHp.Text, Me.txtEMail.Text, Me.txtBigo.Text, g_LoginUser.UserCode, GetAuthCode()) <= 0 Then
 			Call modCommon.MyMsg("수정된 내용이 없거나, 자료저장을 실패하였습니다.", "")
 			Return False
 		End If
@@ -227,21 +217,22 @@ Public Class frmUserSave
 		Dim sSql As String
 
 		sSql = "UPDATE " & TBL_NAME & " SET"
-		sSql &= " username='" & gDB.CnvSQLData(Me.txtName.Text) & "'"
-		sSql &= ",loginid='" & gDB.CnvSQLData(Me.txtLoginID.Text) & "'"
-		sSql &= ",loginpwd='" & gDB.CnvSQLData(Me.txtPwd.Text) & "'"
-		sSql &= ",deptcode='" & gDB.CnvSQLData(Me.fbDept.Code) & "'"
-		sSql &= ",jobclass='" & gDB.CnvSQLData(Me.txtJobClass.Text) & "'"
-		sSql &= ",telno1='" & gDB.CnvSQLData(Me.txtTel.Text) & "'"
-		sSql &= ",hpno='" & gDB.CnvSQLData(Me.txtHp.Text) & "'"
-		sSql &= ",email='" & gDB.CnvSQLData(Me.txtEMail.Text) & "'"
-		sSql &= ",bigo='" & gDB.CnvSQLData(Me.txtBigo.Text) & "'"
-		sSql &= ",authcode='" & gDB.CnvSQLData(GetAuthCode()) & "'"
-		sSql &= ",reg_ucode='" & g_LoginUser.UserCode & "'"
+		sSql &= " username=@p0"
+		sSql &= ",loginid=@p1"
+		sSql &= ",loginpwd=@p2"
+		sSql &= ",deptcode=@p3"
+		sSql &= ",jobclass=@p4"
+		sSql &= ",telno1=@p5"
+		sSql &= ",hpno=@p6"
+		sSql &= ",email=@p7"
+		sSql &= ",bigo=@p8"
+		sSql &= ",authcode=@p9"
+		sSql &= ",reg_ucode=@p10"
 
-		sSql &= " WHERE code='" & gDB.CnvSQLData(mFormData.Code) & "'"
+		sSql &= " WHERE code=@p11"
 
-		If gDB.ExecuteNonQuery(sSql) <= 0 Then
+		If gDB.ExecuteNonQuery(sSql, Me.txtName.Text, Me.txtLoginID.Text, Me.txtPwd.Text, Me.fbDept.Code, Me.txtJobClass.Text, Me.txtTel.Text, _
+				Me.txtHp.Text, Me.txtEMail.Text, Me.txtBigo.Text, GetAuthCode(), g_LoginUser.UserCode, mFormData.Code) <= 0 Then
 			Call modCommon.MyMsg("수정된 내용이 없거나, 자료저장을 실패하였습니다.", "")
 			Return False
 		End If
