@@ -5,7 +5,8 @@ Public Module Session
 
     Public ReadOnly Property Main As frmMain
         Get
-            Return AMS.My.MyProject.Forms.frmMain
+            ' My.Forms keeps one default instance per thread: take the UI thread's.
+            Return Run(Function() AMS.My.MyProject.Forms.frmMain)
         End Get
     End Property
 
