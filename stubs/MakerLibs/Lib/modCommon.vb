@@ -40,8 +40,18 @@ Namespace Global.mjLib
                 If frm.IsDisposed OrElse Not frm.Visible OrElse frm.IsMdiContainer Then Continue For
                 If exceptFormName <> "" AndAlso frm.Name = exceptFormName Then Continue For
                 frm.Close()
-                If Not frm.Modal AndAlso Not frm.IsDisposed AndAlso frm.Visible Then Return False
+                If Not frm.Modal AndAlso Not frm.IsDisposed AndAlso frm.Visible AndAlso Not CloseBehindDialog(frm) Then Return False
             Next
+            Return True
+        End Function
+
+        ' Mono ignores Close for a form behind a modal dialog (Windows closes it): raise its closing events and dispose it.
+        Private Function CloseBehindDialog(ByVal frm As Form) As Boolean
+            Dim e As New FormClosingEventArgs(CloseReason.UserClosing, False)
+            GetType(Form).GetMethod("OnFormClosing", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, {e})
+            If e.Cancel Then Return False
+            GetType(Form).GetMethod("OnFormClosed", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, {New FormClosedEventArgs(CloseReason.UserClosing)})
+            frm.Dispose()
             Return True
         End Function
 
