@@ -67,6 +67,8 @@ Namespace Global.mjCtlDataGridView
 
         Private Sub ApplyStyle(ByVal header As Color, ByVal alternate As Color, ByVal selection As Color, ByVal style As enGridStyle)
             Dim bInput As Boolean = (style = enGridStyle.Edit OrElse style = enGridStyle.IS_INPUT)
+            ' No add-row: the program reads RowCount as the number of data rows (e.g. frmDataImport's checks).
+            Me.AllowUserToAddRows = False
             If style = enGridStyle.MS07_Silver Then header = Color.Silver : alternate = Color.WhiteSmoke
             If style = enGridStyle.eDefColor Then header = SystemColors.Control : alternate = SystemColors.Window
             Me.BackgroundColor = SystemColors.Window
