@@ -3,7 +3,8 @@ Public Class AssetDetailTests
     ''' <summary>Adds an asset by a short INSERT (adding one is another job), opens the asset screen on it, shows the tab.</summary>
     Private Shared Function OpenAsset(name As String, bcode As String, tab As Integer, ByRef code As String) As frmAssetsMast
         EnsureLogin()
-        Exec("INSERT INTO assets (assetname, bcode, itemcode, zonecode, deptcode) VALUES ('" & name & "','" & bcode & "','I000000000','Z000000000','D000000000')")
+        Exec("INSERT IGNORE INTO codetree (code, cdname, pcode, sortn, lv, pname1) VALUES ('I001000000','비품','I000000000',1,1,'비품')")
+        Exec("INSERT INTO assets (assetname, bcode, itemcode, zonecode, deptcode) VALUES ('" & name & "','" & bcode & "','I001000000','Z000000000','D000000000')")
         Dim c = Scalar("SELECT MAX(code) FROM assets")
         code = c
         Dim f = OpenScreen(Of frmAssetsMast)(Main.mnuAssetManage)
