@@ -826,6 +826,8 @@ Module modMain
 
     Public Sub WaitingFormShow(Optional ByVal sTitle As String = "Default", Optional ByVal sDesc As String = "Default")
         Cursor.Current = Cursors.WaitCursor
+        ' frmWaiting disposes itself when frmMain closes; a later login in the same process needs a new one.
+        If m_frmWaiting.IsDisposed Then m_frmWaiting = New frmWaiting
         m_frmWaiting.Show(frmMain)
         m_frmWaiting.Refresh()
     End Sub
