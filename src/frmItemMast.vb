@@ -173,12 +173,13 @@ Public Class frmItemMast
         ' cover the whole subtree.
         sCode = aNode.Name.Substring(0, aNode.Level * 3 + 1) & "%"
 
-        Select Case tabMain.SelectedIndex
-            Case 0
+        ' By the tab itself: Load removes the tabs the user may not see, which shifts the indexes.
+        Select Case tabMain.SelectedTab.Name
+            Case "tpgItem"
                 sField = "itemcode"
-            Case 1
+            Case "tpgZone"
                 sField = "zonecode"
-            Case 2
+            Case "tpgDept"
                 sField = "deptcode"
                 ' Employees are checked for department codes only. All three tabs still check
                 ' assets below.

@@ -279,15 +279,15 @@ Public Class frmMain
         Dim frmOB As frmItemMast
         frmOB = MdiChildShow(New frmItemMast)
 
-        ' The toolbar button matches no case here, so the form keeps its current tab. The indexes
-        ' 0 to 2 must follow the tab order of tabMain.
+        ' The toolbar button matches no case here, so the form keeps its current tab. Tabs are
+        ' chosen by themselves, since the form drops the tabs the user may not see.
         Select Case sender.Name
             Case mnuBaseItem.Name
-                frmOB.tabMain.SelectedIndex = 0
+                frmOB.tabMain.SelectedTab = frmOB.tpgItem
             Case mnuBaseZone.Name
-                frmOB.tabMain.SelectedIndex = 1
+                frmOB.tabMain.SelectedTab = frmOB.tpgZone
             Case mnuBaseDept.Name
-                frmOB.tabMain.SelectedIndex = 2
+                frmOB.tabMain.SelectedTab = frmOB.tpgDept
         End Select
     End Sub
 
