@@ -103,8 +103,8 @@ Partial Public Class frmAssetRpt
             MyMsg("엑셀이 설치되지 않았습니다." & vbCrLf & "설치 후 진행바랍니다.", "")
             Exit Sub
         End If
-        ' The case numbers follow the current tab order: list, history, repair, loan, memo.
-        Select Case tabMain.SelectedIndex
+        ' The case numbers follow the tabs TabPage1-5 (list, history, repair, loan, memo), whichever are shown.
+        Select Case Val(tabMain.SelectedTab.Name.Substring(7)) - 1
             Case 0
                 dgList.ExportToExcel()
             Case 1

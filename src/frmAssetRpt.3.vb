@@ -71,7 +71,8 @@ Partial Public Class frmAssetRpt
     End Sub
 
     Private Sub Refresh_Sheet(Optional ByVal bLimit As Boolean = False)
-        Select Case tabMain.SelectedIndex
+        ' By the tab's own number (TabPage1-5): Load removes the tabs the user may not see.
+        Select Case Val(tabMain.SelectedTab.Name.Substring(7)) - 1
             Case 0
                 Refresh_Details(bLimit)
             Case 1

@@ -309,19 +309,19 @@ Public Class frmMain
         Dim frmObj As frmAssetRpt
         frmObj = MdiChildShow(New frmAssetRpt)
 
-        ' Each menu item and its toolbar button select the same tab. The indexes 0 to 4 must
-        ' follow the tab order of tabMain.
+        ' Each menu item and its toolbar button select the same tab, chosen by itself, since the
+        ' form drops the tabs the user may not see.
         Select Case sender.Name
             Case mnuAssetRpt.Name, toolAssetRpt.Name
-                frmObj.tabMain.SelectedIndex = 0
+                frmObj.tabMain.SelectedTab = frmObj.TabPage1
             Case mnuAssetHistoryRpt.Name, toolAssetHistoryRpt.Name
-                frmObj.tabMain.SelectedIndex = 1
+                frmObj.tabMain.SelectedTab = frmObj.TabPage2
             Case mnuAssetRepairRpt.Name, toolAssetRepairRpt.Name
-                frmObj.tabMain.SelectedIndex = 2
+                frmObj.tabMain.SelectedTab = frmObj.TabPage3
             Case mnuAssetLendRpt.Name, toolAssetLendRpt.Name
-                frmObj.tabMain.SelectedIndex = 3
+                frmObj.tabMain.SelectedTab = frmObj.TabPage4
             Case mnuAssetMemoRpt.Name, toolAssetMemoRpt.Name
-                frmObj.tabMain.SelectedIndex = 4
+                frmObj.tabMain.SelectedTab = frmObj.TabPage5
         End Select
     End Sub
 
