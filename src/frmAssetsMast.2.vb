@@ -210,6 +210,8 @@ Partial Public Class frmAssetsMast
       sSql = mSELECT + mFROM
       sSql = sSql + " WHERE " & "a.code" & " = " & codeValue.ToString
       SqlTableToDataGrid2(mTbl, gDB, sSql, dgList, rowIndex)
+      ' Mono leaves no current row when a row is added to an empty grid (.NET moves to it).
+      If dgList.CurrentRow Is Nothing Then dgList.CurrentCell = dgList("code", rowIndex)
 
       UseState = dgList("usestat", rowIndex).Value
 

@@ -582,6 +582,7 @@ Partial Class frmAssetsMast
         '
         Me.dgList.AllowDrop = True
         Me.dgList.AllowUserToOrderColumns = True
+        Me.dgList.AllowUserToAddRows = False
         Me.dgList.BorderStyle = System.Windows.Forms.BorderStyle.None
         DataGridViewCellStyle1.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle1.BackColor = System.Drawing.SystemColors.Control
