@@ -176,13 +176,15 @@ Partial Public Class frmAssetsMast
 
       Dim rowIdx As Integer = 0
       If Not isBatch Then
+         ' The bound view row is deleted: Mono's Rows.Remove on a bound grid hides another row instead.
          If chkCnt = 0 Then
-            dgList.Rows.Remove(oRow)
+            CType(oRow.DataBoundItem, DataRowView).Delete()
          Else
             For rowIdx = 0 To delCodes.Length - 1
                For Each oRows As DataGridViewRow In dgList.Rows
                   If oRows.Cells("code").Value = delCodes(rowIdx) Then
-                     dgList.Rows.Remove(oRows)
+                     CType(oRows.DataBoundItem, DataRowView).Delete()
+                     Exit For
                   End If
                Next
             Next
