@@ -75,7 +75,8 @@ Public Module Ui
                 seen.Add(f)
                 Messages.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
                 Dim buttons = CType(f.GetType().GetField("buttons", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), Button())
-                Dim b = buttons.FirstOrDefault(Function(x) x IsNot Nothing AndAlso x.DialogResult = Answer)
+                ' Mono's buttons carry no matching DialogResult (its No button has Cancel): the caption decides.
+                Dim b = buttons.FirstOrDefault(Function(x) x IsNot Nothing AndAlso x.Text.Replace("&", "") = Answer.ToString())
                 If b Is Nothing Then b = buttons.First(Function(x) x IsNot Nothing)
                 f.BeginInvoke(New Action(AddressOf b.PerformClick))
             ElseIf f.Modal Then
