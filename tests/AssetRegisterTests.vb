@@ -250,6 +250,7 @@ Public Class AssetRegisterTests
             End Sub)
         Assert.StartsWith("이미지 용량이 너무 큽니다.", Messages.Single())
         Assert.Equal("0|1", Scalar("SELECT CONCAT_WS('|',img1 IS NOT NULL,img2 IS NOT NULL) FROM assets WHERE code=" & a))
+        IO.File.Delete(small) : IO.File.Delete(big)
     End Sub
 
     <Fact>
