@@ -105,6 +105,7 @@ Public Class ToolTests
         OnDialog(Of frmOptionsDB)(Sub(f)
                                       shown = f.txtCompanyName.Text & "|" & f.txtRename1.Text & "|" & f.chkItem1.Checked & f.txtAddItem1.Text & f.chkItemCard1.Checked & "|" & f.cmbMonth.SelectedIndex & f.cmbBcodeLen.SelectedIndex
                                       f.txtRename1.Text = "모델명" : f.chkItem1.Checked = False
+                                      f.cmbMonth.SelectedIndex = 0 : f.cmbBcodeLen.SelectedIndex = 0
                                       f.btnOK.PerformClick()
                                   End Sub)
         Run(Sub() Main.mnuOptionsDB.PerformClick())
