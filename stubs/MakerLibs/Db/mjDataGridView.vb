@@ -65,6 +65,26 @@ Namespace Global.mjCtlDataGridView
             End Try
         End Sub
 
+        ' Mono commits a combo cell's shown text without mapping it back to the ValueMember, so combo columns get a cell that does.
+        Protected Overrides Sub OnColumnAdded(ByVal e As DataGridViewColumnEventArgs)
+            If TypeOf e.Column Is DataGridViewComboBoxColumn AndAlso Not TypeOf e.Column.CellTemplate Is ValueMemberComboCell Then e.Column.CellTemplate = New ValueMemberComboCell
+            MyBase.OnColumnAdded(e)
+        End Sub
+
+        Private Class ValueMemberComboCell
+            Inherits DataGridViewComboBoxCell
+
+            Public Overrides Function ParseFormattedValue(ByVal formattedValue As Object, ByVal cellStyle As DataGridViewCellStyle, ByVal formattedValueTypeConverter As TypeConverter, ByVal valueTypeConverter As TypeConverter) As Object
+                If DataSource IsNot Nothing AndAlso ValueMember <> "" AndAlso DisplayMember <> "" Then
+                    For Each item As Object In ListBindingHelper.GetList(DataSource)
+                        Dim props As PropertyDescriptorCollection = TypeDescriptor.GetProperties(item)
+                        If Convert.ToString(props(DisplayMember).GetValue(item)) = Convert.ToString(formattedValue) Then Return props(ValueMember).GetValue(item)
+                    Next
+                End If
+                Return MyBase.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter)
+            End Function
+        End Class
+
         Private Sub ApplyStyle(ByVal header As Color, ByVal alternate As Color, ByVal selection As Color, ByVal style As enGridStyle)
             Dim bInput As Boolean = (style = enGridStyle.Edit OrElse style = enGridStyle.IS_INPUT)
             ' No add-row: the program reads RowCount as the number of data rows (e.g. frmDataImport's checks).
