@@ -330,6 +330,8 @@ Public Class frmAssetCard
 
 			m_bMultiPrint = True
 			m_iPrintRow = 0
+			' Mono's preview control leaves its own controller on the document, so print through the standard one.
+			PrintDocument1.PrintController = New PrintControllerWithStatusDialog(New Printing.StandardPrintController)
 
 			For Each dgRow In dgList.Rows
 				If dgRow.Cells("colChk").Value = 1 Then
@@ -351,6 +353,7 @@ Public Class frmAssetCard
 				Exit Sub
 			End If
 
+			PrintDocument1.PrintController = New PrintControllerWithStatusDialog(New Printing.StandardPrintController)
 			PrintDocument1.Print()
 		End If
 	End Sub
