@@ -782,15 +782,15 @@ Module modMain
                 scale = Math.Round(CDec(remain * rate), 0, MidpointRounding.AwayFromZero)
             Else
                 ' Within the last twelve months before dtEnd, the remaining Cost - Salvage -
-                ' outSum is spread over the 12 - month2 months left; when month2 is 12 or more,
-                ' monAmt is 0.
+                ' outSum is spread over the 12 - month2 months left; when month2 is 12 (bought in
+                ' the start month), over all 12 months of the last year.
                 If DateDiff(DateInterval.Month, workDate, dtEnd) <= 12 Then
                     ' 마지막해 상각액 = 취득가 - 잔존가액 - 지금까지의 누계.  2011-11-29. ymTo2로 나누면 결산월에 문제 발생. 
                     yearAmt = Cost - Salvage - outSum
                     If month2 < 12 Then
                         monAmt = yearAmt / (12 - month2)
                     Else
-                        monAmt = 0
+                        monAmt = yearAmt / 12
                     End If
                 Else
                     yearAmt = Math.Round(CDec(remain * rate), 0, MidpointRounding.AwayFromZero)
