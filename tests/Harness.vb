@@ -79,7 +79,7 @@ Public Module Ui
                 Dim b = buttons.FirstOrDefault(Function(x) x IsNot Nothing AndAlso x.Text.Replace("&", "") = Answer.ToString())
                 If b Is Nothing Then b = buttons.First(Function(x) x IsNot Nothing)
                 f.BeginInvoke(New Action(AddressOf b.PerformClick))
-            ElseIf f.Modal Then
+            ElseIf f.Modal AndAlso f.Enabled Then ' a disabled dialog waits behind a message box of its own Load
                 seen.Add(f)
                 f.BeginInvoke(New Action(Sub() Handle(f)))
             End If
