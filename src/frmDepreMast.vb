@@ -88,7 +88,8 @@ Public Class frmDepreMast
         ' InitializeComponent() 호출 뒤에 초기화 코드를 추가하세요.
         Call modMain.CommFrmInit(Me, True)
         dgList.SetMijinStyle()
-        dgList.AlternatingRowsDefaultCellStyle = Nothing
+        ' An empty style is what .NET makes of Nothing here; Mono keeps Nothing and fails painting every second row.
+        dgList.AlternatingRowsDefaultCellStyle = New DataGridViewCellStyle
     End Sub
 
     Private Sub InitGrid()
