@@ -27,11 +27,6 @@ Public Class ReportTests
         Return id
     End Function
 
-    ''' <summary>Opens a screen by its frmMain menu item (frmMain's default instance belongs to the UI thread).</summary>
-    Private Shared Function Open(Of T As Form)(item As Func(Of frmMain, ToolStripMenuItem)) As T
-        Return OpenScreen(Of T)(Run(Function() item(Main)))
-    End Function
-
     ''' <summary>Raises a control event the way the control itself does (e.g. a grid double click).</summary>
     Private Shared Sub Raise(c As Object, method As String, e As EventArgs)
         c.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
@@ -47,7 +42,7 @@ Public Class ReportTests
         Exec($"INSERT INTO asset_repair (asetcode, regdate, regbigo, amount) VALUES ({a},'2021-06-01','화면',50000),({a},'2021-07-01','배터리',200000)")
         Exec($"INSERT INTO asset_lend (asetcode, regdate, regbigo) VALUES ({a},'2021-08-01','출장')")
         Exec($"INSERT INTO asset_memo (asetcode, regdate, bigo) VALUES ({a},'2021-09-01','점검 완료')")
-        Dim f = Open(Of frmAssetRpt)(Function(m) m.mnuAssetRpt)
+        Dim f = OpenScreen(Of frmAssetRpt)(Main.mnuAssetRpt)
         Dim seen = Run(Function()
                            f.txtBarcode.Text = bc
                            f.cmbRepairBigo.SelectedIndex = 2 : f.txtRepairFind.Text = "100,000~"
@@ -60,7 +55,7 @@ Public Class ReportTests
                                r.Add(String.Join(",", grids(t).Rows.Cast(Of DataGridViewRow).Select(Function(x) Convert.ToString(x.Cells(cols(t)).Value))))
                            Next
                            r.Add(f.lblTotal.Text)
-                           f.Close() : Pump()
+                           f.Close()
                            Return r
                        End Function)
         Assert.Equal({"수리", "본관", "배터리", "출장", "점검 완료", "1,234,567"}, seen.ToArray())
@@ -73,7 +68,7 @@ Public Class ReportTests
         Asset("카드1", Child(i, 1), z, d, "1991-02-01", 300000)
         Dim a2 = Asset("카드2", Child(i, 1), z, d, "1991-02-02", 400000)
         Run(Sub() gDB.BlobUpdate("assets", "img1", "code=" & a2, New Bitmap(37, 23)))
-        Dim f = Open(Of frmAssetCard)(Function(m) m.mnuAssetCard)
+        Dim f = OpenScreen(Of frmAssetCard)(Main.mnuAssetCard)
         Dim pages = 0
         Run(Sub()
                 AddHandler f.PrintDocument1.PrintPage, Sub() pages += 1
@@ -86,7 +81,7 @@ Public Class ReportTests
                 Pump()
                 Assert.True(pages > 0)
                 Assert.Equal(New Size(37, 23), f.pic1.Image.Size)
-                f.Close() : Pump()
+                f.Close()
             End Sub)
     End Sub
 
@@ -100,14 +95,14 @@ Public Class ReportTests
         Dim pdf = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
         Dim count = Function() If(IO.Directory.Exists(pdf), IO.Directory.GetFiles(pdf, "*.pdf").Length, 0)
         Dim before = count()
-        Dim f = Open(Of frmAssetCard)(Function(m) m.mnuAssetCard)
+        Dim f = OpenScreen(Of frmAssetCard)(Main.mnuAssetCard)
         Run(Sub()
                 f.chkBuyTerm.Checked = True : f.dtpBuyDate1.Value = #3/1/1992# : f.dtpBuyDate2.Value = #3/2/1992#
                 f.btnQuery.PerformClick()
                 f.btnPrint.PerformClick()
                 f.chkAll.Checked = True
                 f.btnPrint.PerformClick()
-                f.Close() : Pump()
+                f.Close()
             End Sub)
         Assert.Equal({"정말 인쇄할까요?", "선택된 2건을 정말 인쇄할까요?"}, Messages)
         Dim sw = Stopwatch.StartNew()
@@ -124,7 +119,7 @@ Public Class ReportTests
         Asset("그래프1", Child(i, 1), Child(z, 1), Child(d, 1), "2020-01-01", 1000000)
         Asset("그래프2", Child(i, 1), Child(z, 2), Child(d, 1), "2020-01-01", 3000000)
         Asset("그래프3", Child(i, 2), Child(z, 1), Child(d, 2), "2020-01-01", 2000000)
-        Dim f = Open(Of frmAssetGraph)(Function(m) m.mnuAssetGraph)
+        Dim f = OpenScreen(Of frmAssetGraph)(Main.mnuAssetGraph)
         Dim seen = Run(Function()
                            Dim draw = Function(x As RadioButton, xCode As String, c As RadioButton, cCode As String, type As Integer) As String
                                           x.Checked = True : c.Checked = True
@@ -144,7 +139,7 @@ Public Class ReportTests
                            r.Add(draw(f.optDeptX, d, f.optItemC, i, 2))
                            f.optItemX.Checked = True : f.optItemC.Checked = True
                            f.btnQuery.PerformClick()
-                           f.Close() : Pump()
+                           f.Close()
                            Return r
                        End Function)
         Assert.Equal({"PC,프린터 Cluster LineItem:본관=1/1 LineItem:별관=1/0",
@@ -163,14 +158,14 @@ Public Class ReportTests
         Asset("집계3", Child(i, 2), Child(z, 1), d, $"{y - 1}-03-01", 0)
         Asset("집계4", Child(i, 2), Child(z, 2), d, $"{y - 1}-03-01", 0, $"enddate='{y - 1}-12-31'")
         Asset("집계5", Child(i, 1), Child(z, 1), d, $"{y + 1}-01-01", 0)
-        Dim f = Open(Of frmAssetSum)(Function(m) m.mnuAssetSum)
+        Dim f = OpenScreen(Of frmAssetSum)(Main.mnuAssetSum)
         Dim grid = Run(Function()
                            f.cmbSumType.SelectedIndex = 0
                            f.fbItem.FindName(i) : f.fbZoneDept.FindName(z)
                            f.btnQuery.PerformClick()
                            Dim r = f.dgList.Rows.Cast(Of DataGridViewRow).Select(Function(row) String.Join(",", row.Cells.Cast(Of DataGridViewCell).Skip(1).Select(Function(c) c.Value))).ToList()
                            r.Insert(0, String.Join(",", f.dgList.Columns.Cast(Of DataGridViewColumn).Skip(1).Select(Function(c) c.HeaderText)))
-                           f.Close() : Pump()
+                           f.Close()
                            Return r
                        End Function)
         Assert.Equal({"분류명,PC,프린터,분류계", "본관,1,1,2", "별관,1,0,1", "합계,2,1,3"}, grid.ToArray())
@@ -180,7 +175,7 @@ Public Class ReportTests
     Public Sub DepreciationAccountsAddEditAndGuardedDelete()
         EnsureLogin()
         Dim nm = "계정" & (DateTime.Now.Ticks Mod 1000000)
-        Dim f = Open(Of frmDepreCodeMast)(Function(m) m.mnuDepreCode)
+        Dim f = OpenScreen(Of frmDepreCodeMast)(Main.mnuDepreCode)
         OnDialog(Of frmDepreCodeSave)(Sub(s)
                                           s.txtName.Text = nm : s.optType1.Checked = True : s.ntxYears.Text = "4" : s.optRoundDown.Checked = True : s.txtBigo.Text = "비품"
                                           s.btnSave.PerformClick()
@@ -220,7 +215,7 @@ Public Class ReportTests
         Dim left = Run(Function()
                            f.btnDataDel.PerformClick()
                            Dim n = f.dgList.Rows.Cast(Of DataGridViewRow).Count(Function(r) r.Cells("code").Value.ToString = code)
-                           f.Close() : Pump()
+                           f.Close()
                            Return n
                        End Function)
         Assert.Equal(0, left)
@@ -238,10 +233,11 @@ Public Class ReportTests
         Dim a1 = Asset("상각1", i, z, d, "2020-01-01", 1000000)
         ' Bought for 800,000 but its yearly amount still follows an older price.
         Dim a2 = Asset("상각2", i, z, d, "2020-01-01", 800000, "dep_code=7071, dep_years=4, dep_amt=100000")
-        Dim f = Open(Of frmDepreMast)(Function(m) m.mnuDepreManage)
+        Dim f = OpenScreen(Of frmDepreMast)(Main.mnuDepreManage)
         Dim shown = Run(Function()
                             f.fbItem.FindName(i)
                             f.btnQuery.PerformClick()
+                            f.dgList.Refresh()
                             f.dgList.CurrentCell = f.dgList("dep_code", 0)
                             f.dgList.BeginEdit(True)
                             Dim cb = CType(f.dgList.EditingControl, ComboBox)
@@ -256,7 +252,7 @@ Public Class ReportTests
                             f.dgList.EndEdit()
                             f.btnReCalc.PerformClick()
                             f.btnSave.PerformClick()
-                            f.Close() : Pump()
+                            f.Close()
                             Return s1
                         End Function)
         Assert.Equal("정률법,5,50000,0.451", shown)
@@ -285,13 +281,13 @@ Public Class ReportTests
     Public Sub DepreciationStatementPerAsset()
         EnsureLogin()
         Dim i = DepreAssets(708)
-        Dim f = Open(Of frmDepreRpt10)(Function(m) m.mnuDepreRpt10)
+        Dim f = OpenScreen(Of frmDepreRpt10)(Main.mnuDepreRpt10)
         Dim rows = Run(Function()
                            f.fbItem.FindName(i) : f.cmbYear.SelectedIndex = 0 : f.cmbMonth.SelectedIndex = 5
                            f.btnQuery.PerformClick()
                            Dim r = f.dgList.Rows.Cast(Of DataGridViewRow).Select(Function(x) x.Cells("assetname").Value & ":" & String.Join(",", Figures.Select(Function(c) x.Cells(c).Value))).ToList()
                            r.Add(f.lblDateDesc.Text)
-                           f.Close() : Pump()
+                           f.Close()
                            Return r
                        End Function)
         Assert.Equal({"무계정:0,0,0,0,0", "정액:240000,120000,360000,960000,840000", "신규:,,,,", "정률:788799,92726,881525,411201,318475",
@@ -302,12 +298,12 @@ Public Class ReportTests
     Public Sub DepreciationSummaryPerAccount()
         EnsureLogin()
         Dim i = DepreAssets(709)
-        Dim f = Open(Of frmDepreRpt20)(Function(m) m.mnuDepreRpt20)
+        Dim f = OpenScreen(Of frmDepreRpt20)(Main.mnuDepreRpt20)
         Dim rows = Run(Function()
                            f.fbItem.FindName(i) : f.cmbYear.SelectedIndex = 0 : f.cmbMonth.SelectedIndex = 5
                            f.btnQuery.PerformClick()
                            Dim r = f.dgList.Rows.Cast(Of DataGridViewRow).Select(Function(x) x.Cells("dep_name").Value & ":" & String.Join(",", Figures.Select(Function(c) x.Cells(c).Value))).ToList()
-                           f.Close() : Pump()
+                           f.Close()
                            Return r
                        End Function)
         Assert.Equal({":0,0,0,0,0", "정액7090:240000,120000,360000,960000,840000", "정률7091:788799,92726,881525,411201,318475",
