@@ -4,9 +4,9 @@
 # a fresh test database.
 set -euo pipefail
 cd "$(dirname "$0")"
-if ! command -v mono >/dev/null || ! command -v xvfb-run >/dev/null || ! command -v mariadb >/dev/null || ! command -v socat >/dev/null; then
+if ! command -v mono >/dev/null || ! command -v xvfb-run >/dev/null || ! command -v mariadb >/dev/null || ! command -v lpadmin >/dev/null || ! command -v socat >/dev/null; then
   apt-get update -qq
-  DEBIAN_FRONTEND=noninteractive apt-get install -y -qq mono-complete xvfb xauth mariadb-server socat >/dev/null
+  DEBIAN_FRONTEND=noninteractive apt-get install -y -qq mono-complete xvfb xauth mariadb-server socat cups printer-driver-cups-pdf >/dev/null
 fi
 export MONO_IOMAP=all
 dotnet build -nologo -v q -clp:ErrorsOnly stubs/VendorServer/VendorServer.vbproj

@@ -24,4 +24,10 @@ cp "$_st/bin/mysqldump.exe" "$_app/mysqldump_$(printf %.4s "$_ver" | tr -d .).ex
 # Empty PDA device folder (key PDA_DevicePath in DBS/AppConfig.xml, default <app>/PDA_DEVICE)
 _dev=$(sed -n 's/.*key="PDA_DevicePath" value="\([^"]*\)".*/\1/p' "$_app/DBS/AppConfig.xml" 2>/dev/null || true)
 _dev=${_dev//\\//}; mkdir -p "${_dev:-$_app/PDA_DEVICE}"
+# Card printer: CUPS with a CUPS-PDF queue as the default; each job becomes a PDF in the user's ~/PDF
+if command -v lpadmin >/dev/null; then
+  lpstat -r 2>/dev/null | grep -q "is running" || service cups start >/dev/null 2>&1 || true
+  lpstat -v PDF >/dev/null 2>&1 || lpadmin -p PDF -E -v cups-pdf:/ -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd 2>/dev/null || true
+  lpadmin -d PDF || true
+fi
 unset _st _app _port _i _reg _db _ver _dev
