@@ -8,6 +8,7 @@ Imports System.Threading
 
 Public Module Ui
     Private host As Form
+    Private stuck As Boolean
     Private ReadOnly handlers As New List(Of KeyValuePair(Of Type, Action(Of Form)))
     Private ReadOnly seen As New HashSet(Of Form)
     ''' <summary>Texts of the message boxes shown since the last Reset.</summary>
@@ -36,14 +37,24 @@ Public Module Ui
     ''' <summary>Runs the action on the UI thread and returns when it ends.</summary>
     Public Sub Run(action As Action)
         Start()
+        If Not host.InvokeRequired Then action() : Return
+        ' A UI thread that hung once stays stuck: later tests fail at once instead of waiting.
+        If stuck Then Throw New TimeoutException("The UI thread hung in an earlier test.")
         Dim err As Exception = Nothing
-        host.Invoke(Sub()
-                        Try
-                            action()
-                        Catch ex As Exception
-                            err = ex
-                        End Try
-                    End Sub)
+        Dim done As New ManualResetEvent(False)
+        host.BeginInvoke(Sub()
+                             Try
+                                 action()
+                             Catch ex As Exception
+                                 err = ex
+                             Finally
+                                 done.Set()
+                             End Try
+                         End Sub)
+        If Not done.WaitOne(TimeSpan.FromMinutes(2)) Then
+            stuck = True
+            Throw New TimeoutException("The UI work did not finish within 2 minutes.")
+        End If
         If err IsNot Nothing Then Throw New Exception(err.Message, err)
     End Sub
 
