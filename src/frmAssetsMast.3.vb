@@ -726,10 +726,14 @@ Partial Public Class frmAssetsMast
         sSQL &= " WHERE " & sWhere
         sSQL &= " ORDER BY a.regdate, a.code"
 
+        FillDetailGrid(Me.dgLend, sSQL, rowIndex)
+    End Sub
+
+    Private Sub FillDetailGrid(ByVal dg As DataGridView, ByVal sSQL As String, ByVal rowIndex As Integer?)
         If rowIndex.HasValue Then
-            SqlToDataGrid(modMain_define.gDB, sSQL, Me.dgLend, rowIndex.Value, "")
+            SqlToDataGrid(modMain_define.gDB, sSQL, dg, rowIndex.Value, "")
         Else
-            SqlToDataGrid(modMain_define.gDB, sSQL, Me.dgLend, "")
+            SqlToDataGrid(modMain_define.gDB, sSQL, dg, "")
         End If
     End Sub
 
@@ -801,16 +805,18 @@ Partial Public Class frmAssetsMast
         DeleteDetailRow(Me.dgLend, "l_code", "asset_lend", "대여내역")
     End Sub
 
-    Private Sub dgLend_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgLend.CellDoubleClick
+    ' The lend and memo grids work as the repair grid: double click or Enter edits, F4 deletes.
+    Private Sub dgLendMemo_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgLend.CellDoubleClick, dgMemo.CellDoubleClick
         If e.RowIndex >= 0 Then
-            Me.btnDataLendEdit.PerformClick()
+            If sender Is Me.dgLend Then Me.btnDataLendEdit.PerformClick() Else Me.btnDataMemoEdit.PerformClick()
         End If
     End Sub
 
-    Private Sub dgLend_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dgLend.KeyDown
+    Private Sub dgLendMemo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dgLend.KeyDown, dgMemo.KeyDown
+        Dim bLend As Boolean = sender Is Me.dgLend
         Select Case e.KeyCode
-            Case Keys.Enter, Keys.Return : e.Handled = True : Call Me.btnDataLendEdit.PerformClick()
-            Case Keys.F4 : Call Me.btnDataLendDel.PerformClick()
+            Case Keys.Enter, Keys.Return : e.Handled = True : Call If(bLend, Me.btnDataLendEdit, Me.btnDataMemoEdit).PerformClick()
+            Case Keys.F4 : Call If(bLend, Me.btnDataLendDel, Me.btnDataMemoDel).PerformClick()
         End Select
     End Sub
 
@@ -831,11 +837,7 @@ Partial Public Class frmAssetsMast
         sSQL &= " WHERE " & sWhere
         sSQL &= " ORDER BY a.regdate, a.code"
 
-        If rowIndex.HasValue Then
-            SqlToDataGrid(modMain_define.gDB, sSQL, Me.dgMemo, rowIndex.Value, "")
-        Else
-            SqlToDataGrid(modMain_define.gDB, sSQL, Me.dgMemo, "")
-        End If
+        FillDetailGrid(Me.dgMemo, sSQL, rowIndex)
     End Sub
 
     Private Sub btnDataMemoAdd_Click(sender As Object, e As EventArgs) Handles btnDataMemoAdd.Click
@@ -881,19 +883,6 @@ Partial Public Class frmAssetsMast
 
     Private Sub btnDataMemoDel_Click(sender As Object, e As EventArgs) Handles btnDataMemoDel.Click
         DeleteDetailRow(Me.dgMemo, "m_code", "asset_memo", "메모")
-    End Sub
-
-    Private Sub dgMemo_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgMemo.CellDoubleClick
-        If e.RowIndex >= 0 Then
-            Me.btnDataMemoEdit.PerformClick()
-        End If
-    End Sub
-
-    Private Sub dgMemo_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dgMemo.KeyDown
-        Select Case e.KeyCode
-            Case Keys.Enter, Keys.Return : e.Handled = True : Call Me.btnDataMemoEdit.PerformClick()
-            Case Keys.F4 : Call Me.btnDataMemoDel.PerformClick()
-        End Select
     End Sub
 
 #End Region
