@@ -1,3 +1,4 @@
+' Replacement for the maker's mjDBLibBase library, written from the program's callers.
 Imports System.Data.Common
 
 Namespace Global.mjDBLibBase

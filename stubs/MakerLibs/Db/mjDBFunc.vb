@@ -1,3 +1,4 @@
+' Replacement for the maker's mjDBLibBase library, written from the program's callers.
 Namespace Global.mjDBLibBase
 
     Public Module mjDBFunc

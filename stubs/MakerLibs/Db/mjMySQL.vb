@@ -1,3 +1,4 @@
+' Replacement for the maker's mjDBLibMySQL library, written from the program's callers.
 Imports System.Data.Common
 Imports MySql.Data.MySqlClient
 

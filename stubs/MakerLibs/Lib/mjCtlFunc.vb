@@ -1,3 +1,4 @@
+' Replacement for the maker's mjCtlFunc library, written from the program's callers.
 Namespace Global.mjCtlFunc
 
     Public Module UI

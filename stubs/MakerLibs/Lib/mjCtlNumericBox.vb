@@ -1,3 +1,4 @@
+' Replacement for the maker's mjCtlNumericBox library, written from the program's callers.
 Imports System.ComponentModel
 Imports System.Globalization
 

@@ -1,3 +1,4 @@
+' Replacement for the maker's mjCtlTextBox library, written from the program's callers.
 Imports System.ComponentModel
 
 Namespace Global.mjCtlTextBox

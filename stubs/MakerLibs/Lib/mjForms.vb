@@ -1,3 +1,5 @@
+' Replacement for the maker's mjForms library. frmNewVerUpdate stands in for the vendor's updater: it checks the
+' download address as frmPdaInstall does, downloads a newer setup into DBS\Download and starts it.
 Imports System.IO
 Imports System.Net
 

@@ -1,3 +1,4 @@
+' Replacement for the maker's mjLib library, written from the program's callers.
 Imports System.IO
 Imports System.Net.NetworkInformation
 Imports System.Security.Cryptography

@@ -1,3 +1,4 @@
+' Replacement for the maker's mjXmlConfig library, written from the program's callers.
 Imports System.IO
 Imports System.Xml.Linq
 
