@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frmAssetLendSave
-    Inherits System.Windows.Forms.Form
+    Inherits frmAssetStateSave
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -290,21 +290,13 @@ Partial Class frmAssetLendSave
 
 	End Sub
     Friend WithEvents pnlContents As System.Windows.Forms.Panel
-    Friend WithEvents btnClose As System.Windows.Forms.Button
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
-    Friend WithEvents btnSave As System.Windows.Forms.Button
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents txtCode As mjCtlTextBox.mjTextBox
     Friend WithEvents Label2 As System.Windows.Forms.Label
-    Friend WithEvents dtpDate As System.Windows.Forms.DateTimePicker
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents fbUser As ucFindBox
     Friend WithEvents Label4 As System.Windows.Forms.Label
-    Friend WithEvents fbCust As ucFindBox
     Friend WithEvents Label5 As System.Windows.Forms.Label
-    Friend WithEvents txtBigo As mjCtlTextBox.mjTextBox
     Friend WithEvents Label6 As System.Windows.Forms.Label
-    Friend WithEvents dtpEndDate As System.Windows.Forms.DateTimePicker
     Friend WithEvents Label7 As System.Windows.Forms.Label
-    Friend WithEvents txtEndBigo As mjCtlTextBox.mjTextBox
 End Class

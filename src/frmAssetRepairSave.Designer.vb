@@ -1,6 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frmAssetRepairSave
-    Inherits System.Windows.Forms.Form
+    Inherits frmAssetStateSave
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
@@ -291,9 +291,7 @@ Partial Class frmAssetRepairSave
 
 	End Sub
     Friend WithEvents pnlContents As System.Windows.Forms.Panel
-    Friend WithEvents btnClose As System.Windows.Forms.Button
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
-    Friend WithEvents btnSave As System.Windows.Forms.Button
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label
@@ -301,11 +299,5 @@ Partial Class frmAssetRepairSave
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents Label7 As System.Windows.Forms.Label
     Friend WithEvents Label12 As System.Windows.Forms.Label
-    Friend WithEvents txtCode As mjCtlTextBox.mjTextBox
-    Friend WithEvents txtBigo As mjCtlTextBox.mjTextBox
-    Friend WithEvents txtEndBigo As mjCtlTextBox.mjTextBox
     Friend WithEvents txtAmount As mjCtlNumericBox.mjNumericBox
-    Friend WithEvents fbCust As ucFindBox
-    Friend WithEvents dtpDate As System.Windows.Forms.DateTimePicker
-    Friend WithEvents dtpEndDate As System.Windows.Forms.DateTimePicker
 End Class
