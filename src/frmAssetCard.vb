@@ -26,13 +26,15 @@ Public Class frmAssetCard
 	End Sub
 
 	''' <summary>
-	''' KeyPreview is set on the form, so F5 reaches this handler even while a grid or find box has
+	''' KeyPreview is set on the form, so F5 and F7 reach this handler even while a grid or find box has
 	''' focus.
 	''' </summary>
 	Private Sub frmItems_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 		Select Case e.KeyCode
 			Case Keys.F5
 				btnQuery.PerformClick()
+			Case Keys.F7
+				btnPrint.PerformClick()
 		End Select
 	End Sub
 
@@ -320,6 +322,8 @@ Public Class frmAssetCard
 	Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
 		Dim lRowCnt As Integer
 		Dim dgRow As DataGridViewRow
+		' The preview's controller, given back after printing so that later previews still draw.
+		Dim ctlPreview As Printing.PrintController = PrintDocument1.PrintController
 
 		lRowCnt = GetCheckedListCount()
 		' With one or no row checked, the card printed is the current row, not the checked one.
@@ -356,6 +360,7 @@ Public Class frmAssetCard
 			PrintDocument1.PrintController = New PrintControllerWithStatusDialog(New Printing.StandardPrintController)
 			PrintDocument1.Print()
 		End If
+		PrintDocument1.PrintController = ctlPreview
 	End Sub
 
 	Private Sub GetPrintDatas()

@@ -87,6 +87,7 @@ Public Class frmAssetsBatchEdit
 
             ' OnSaved is raised before Close, so handlers still get an open form.
             clsForms.MyFloatMsg("자료가 저장되었습니다.")
+            Me.DialogResult = Windows.Forms.DialogResult.OK
             Me.Close()
         End If
     End Sub

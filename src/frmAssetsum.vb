@@ -68,6 +68,14 @@ Public Class frmAssetSum
         End While
         rs.Close()
 
+        '하위항목 없으면 자기자신 표시 (Mid keeps a level-3 code whole, as SUBSTR does)
+        If Me.dgList.ColumnCount = 2 Then
+            For Each r As DataRow In gDB.GetDataTable("SELECT code, cdname FROM codetree WHERE code=@p0", parentCode).Rows
+                idx = Me.dgList.Columns.Add(Mid(r("code").ToString, 1, lv * 3 + 1), r("cdname").ToString)
+                Me.dgList.Columns.Item(idx).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+            Next
+        End If
+
         ' The total column must stay last. Row sums stop at ColumnCount - 2 and write into this
         ' column.
         idx = Me.dgList.Columns.Add("total", "분류계")

@@ -51,8 +51,8 @@ Public Class frmDataImport
         If Me.OpenFileDialog1.ShowDialog = System.Windows.Forms.DialogResult.OK Then
             sPath = Me.OpenFileDialog1.FileName
             txtFilePath.Text = sPath
-            ' Saves only the folder, for the next dialog's starting directory.
-            modMain.SetLocalSetting("DataImportPath", sPath.Substring(0, sPath.LastIndexOf("\")))
+            ' Saves only the folder, for the next dialog's starting directory (either separator).
+            modMain.SetLocalSetting("DataImportPath", sPath.Substring(0, sPath.LastIndexOfAny("\/".ToCharArray())))
 
             dgList.DataSource = Nothing
             dgList.Rows.Clear()
@@ -64,6 +64,8 @@ Public Class frmDataImport
             Else
                 sConnstring = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & sPath & ";Extended Properties=Excel 8.0;"
             End If
+            ' Mono has no OleDb: its connection throws, and the half-made one's finalizer ends the program.
+            If Type.GetType("Mono.Runtime") IsNot Nothing Then MessageBox.Show("OleDb is not implemented", "엑셀파일 열기 실패") : Exit Sub
             cnXls = New OleDb.OleDbConnection(sConnstring)
 
             Try

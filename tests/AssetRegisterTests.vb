@@ -59,15 +59,6 @@ Public Class AssetRegisterTests
                        End Sub)
     End Sub
 
-    ''' <summary>Answers the next file dialog by typing the path into its file name box and pressing Open.</summary>
-    Private Shared Sub PickFile(path As String)
-        OnDialog(Of Form)(Sub(d)
-                              Dim owner = d.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d)
-                              CType(GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(owner), ComboBox).Text = path
-                              d.Controls.OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick()
-                          End Sub)
-    End Sub
-
     Private Shared Function Codes(f As frmAssetsMast) As String()
         Return f.dgList.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells("code").Value.ToString).ToArray()
     End Function
@@ -182,6 +173,7 @@ Public Class AssetRegisterTests
                                                          End Sub)
                         Run(Sub()
                                 f.dgList.Sort(f.dgList.Columns("code"), ComponentModel.ListSortDirection.Descending)
+                                f.dgList.CurrentCell = RowOf(f, a).Cells("assetname")
                                 Tick(f, a, b)
                                 f.btnDataMainEdit.PerformClick()
                             End Sub)
@@ -196,6 +188,8 @@ Public Class AssetRegisterTests
               End Sub)
         Assert.Equal(2, Messages.Count)
         Assert.StartsWith("『추가항목1』를 포함한 총 1개 항목", Messages(0))
+        ' The detail pane of the current (ticked) asset shows the new department.
+        Assert.Equal("D" & tg & d3.Substring(1, 3), Run(Function() f.lblDept.Text))
         Dim hist = Function(code As String, dept As String) code & ":UF" & tg & ":부서 변경|D" & tg & dept.Substring(1, 3) & "|D" & tg & d3.Substring(1, 3)
         Assert.Equal({hist(a, d1), hist(b, d2), c & "::"},
                      Scalar("SELECT GROUP_CONCAT(CONCAT(a.code,':',a.ufield1,':',IFNULL((SELECT GROUP_CONCAT(CONCAT_WS('|',histtype,valold,valnew)) FROM asset_history WHERE asetcode=a.code),'')) ORDER BY a.code SEPARATOR '#') FROM assets a WHERE code IN (" & a & "," & b & "," & c & ")").Split("#"c))

@@ -106,6 +106,15 @@ Public Module Ui
         If h Is Nothing Then f.Close() Else h(f)
     End Sub
 
+    ''' <summary>Answers the next file dialog by typing the path into its file name box and pressing Open.</summary>
+    Public Sub PickFile(path As String)
+        OnDialog(Of Form)(Sub(d)
+                              Dim owner = d.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d)
+                              CType(GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(owner), ComboBox).Text = path
+                              d.Controls.OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick()
+                          End Sub)
+    End Sub
+
     ''' <summary>Lets queued UI work (BeginInvoke, timers) run on the UI thread.</summary>
     Public Sub Pump()
         Application.DoEvents()

@@ -99,9 +99,16 @@ Public Class ReportTests
         Run(Sub()
                 f.chkBuyTerm.Checked = True : f.dtpBuyDate1.Value = #3/1/1992# : f.dtpBuyDate2.Value = #3/2/1992#
                 f.btnQuery.PerformClick()
-                f.btnPrint.PerformClick()
+                Raise(f, "OnKeyDown", New KeyEventArgs(Keys.F7))
                 f.chkAll.Checked = True
                 f.btnPrint.PerformClick()
+                ' The preview still draws after printing.
+                Dim pages = 0
+                AddHandler f.PrintDocument1.PrintPage, Sub() pages += 1
+                Raise(f.dgList, "OnCellDoubleClick", New DataGridViewCellEventArgs(2, 1))
+                f.PrintPreviewControl1.Refresh()
+                Pump()
+                Assert.True(pages > 0)
                 f.Close()
             End Sub)
         Assert.Equal({"정말 인쇄할까요?", "선택된 2건을 정말 인쇄할까요?"}, Messages)
@@ -161,14 +168,18 @@ Public Class ReportTests
         Dim f = OpenScreen(Of frmAssetSum)(Main.mnuAssetSum)
         Dim grid = Run(Function()
                            f.cmbSumType.SelectedIndex = 0
-                           f.fbItem.FindName(i) : f.fbZoneDept.FindName(z)
-                           f.btnQuery.PerformClick()
-                           Dim r = f.dgList.Rows.Cast(Of DataGridViewRow).Select(Function(row) String.Join(",", row.Cells.Cast(Of DataGridViewCell).Skip(1).Select(Function(c) c.Value))).ToList()
-                           r.Insert(0, String.Join(",", f.dgList.Columns.Cast(Of DataGridViewColumn).Skip(1).Select(Function(c) c.HeaderText)))
+                           Dim r As New List(Of String)
+                           For Each item In {i, Child(i, 1)} ' a leaf item counts in a column of its own
+                               f.fbItem.FindName(item) : f.fbZoneDept.FindName(z)
+                               f.btnQuery.PerformClick()
+                               r.Add(String.Join(",", f.dgList.Columns.Cast(Of DataGridViewColumn).Skip(1).Select(Function(c) c.HeaderText)))
+                               r.AddRange(f.dgList.Rows.Cast(Of DataGridViewRow).Select(Function(row) String.Join(",", row.Cells.Cast(Of DataGridViewCell).Skip(1).Select(Function(c) c.Value))))
+                           Next
                            f.Close()
                            Return r
                        End Function)
-        Assert.Equal({"분류명,PC,프린터,분류계", "본관,1,1,2", "별관,1,0,1", "합계,2,1,3"}, grid.ToArray())
+        Assert.Equal({"분류명,PC,프린터,분류계", "본관,1,1,2", "별관,1,0,1", "합계,2,1,3",
+                      "분류명,PC,분류계", "본관,1,1", "별관,1,1", "합계,2,2"}, grid.ToArray())
     End Sub
 
     <Fact>

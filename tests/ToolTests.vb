@@ -219,7 +219,11 @@ Public Class ToolTests
         Dim n = (Now.Ticks \ 10000000 Mod 100000).ToString()
         Dim good = {New Object() {"엑셀품목" & n, "노트북", #5/10/2011#, 1500000.0, "엑셀부서" & n, "엑셀위치" & n, "관리자", "엑셀사원" & n, "엑셀업체" & n},
                     New Object() {"엑셀품목" & n, "모니터", Nothing, Nothing, "엑셀부서" & n, "엑셀위치" & n, Nothing, "엑셀사원" & n, Nothing}}
+        Dim xls = Path.Combine(Path.GetTempPath(), "import.xls")
+        File.WriteAllText(xls, "")
         OnDialog(Of frmDataImport)(Sub(f)
+                                       ' Picking the file saves its folder; Mono has no OleDb to read it (the grid is then filled as that read would).
+                                       PickFile(xls) : f.btnFolderFind.PerformClick()
                                        FillSheet(f, good(0), {good(0)(0), Nothing, Nothing, Nothing, good(0)(4), good(0)(5), Nothing, Nothing, Nothing})
                                        f.btnValidate.PerformClick()
                                        FillSheet(f, good)
@@ -236,7 +240,8 @@ Public Class ToolTests
                 Main.mnuToolimport.PerformClick()
                 Threading.Thread.CurrentThread.CurrentCulture = c
             End Sub)
-        Assert.Equal({"필수 필드에 데이터가 입력되지 않았습니다.", "미등록 기초자료 발견!", "가져오기를 완료했습니다."}, Messages.Where(Function(m) Not m.StartsWith("정말")).Select(Function(m) m.Split(ChrW(13))(0)).ToArray())
+        Assert.Equal(Path.GetDirectoryName(xls), GetLocalSetting("DataImportPath", ""))
+        Assert.Equal({"OleDb is not implemented", "필수 필드에 데이터가 입력되지 않았습니다.", "미등록 기초자료 발견!", "가져오기를 완료했습니다."}, Messages.Where(Function(m) Not m.StartsWith("정말")).Select(Function(m) m.Split(ChrW(13))(0)).ToArray())
         Assert.Equal(before + 2, CInt(Scalar("SELECT COUNT(*) FROM assets")))
         Assert.Equal("노트북|엑셀품목#|엑셀부서#|엑셀위치#|관리자|엑셀사원#|엑셀업체#|2011-05-10|1500000|추가8 모니터|엑셀품목#|엑셀부서#|엑셀위치#||엑셀사원#|||0|추가8".Replace("#", n),
                      Scalar("SELECT GROUP_CONCAT(CONCAT_WS('|', a.assetname, i.cdname, d.cdname, z.cdname, IFNULL(o.username,''), u.username, IFNULL(c.compname,''), a.buydate, a.buyamount, a.ufield8) ORDER BY a.code SEPARATOR ' ') FROM assets a JOIN codetree i ON i.code=a.itemcode JOIN codetree d ON d.code=a.deptcode JOIN codetree z ON z.code=a.zonecode LEFT JOIN local_user o ON o.code=a.offrcode JOIN local_user u ON u.code=a.usercode LEFT JOIN customer c ON c.code=a.custcode WHERE a.code > (SELECT MAX(code) - 2 FROM assets)"))
