@@ -99,7 +99,8 @@ Public Class AssetDetailTests
         OnDialog(Of frmAssetLendSave)(Sub(d)
                                           d.btnSave.PerformClick()
                                           Assert.True(d.Visible)
-                                          d.fbUser.FindName("000000") : d.txtBigo.Text = "출장용"
+                                          d.fbUser.txtFind.Text = "관리자" : d.fbUser.btnFind.PerformClick() ' a unique match is picked at once
+                                          d.txtBigo.Text = "출장용"
                                           d.btnSave.PerformClick()
                                       End Sub)
         Run(Sub() f.btnDataLendAdd.PerformClick())

@@ -165,6 +165,11 @@ Public Class AssetRegisterTests
         Dim d1 = NewCode("D"), d2 = NewCode("D"), d3 = NewCode("D")
         Dim a = NewAsset("일괄", dept:=d1), b = NewAsset("일괄", dept:=d2), c = NewAsset("일괄", dept:=d1)
         Dim f = OpenMast()
+        ' Only this test's assets are listed, so the list reloaded after a batch edit starts at a ticked one.
+        Run(Sub()
+                f.cmbFindKey.SelectedValue = "a.assetname" : f.txtFind.Text = "일괄" & tg
+                f.btnQuery.PerformClick()
+            End Sub)
         ' The grid is sorted against the code order, so the ticked list and the database rows differ in order.
         Dim batch = Sub(fill As Action(Of frmAssetsBatchEdit))
                         Dialog(Of frmAssetsBatchEdit)(Sub(d)

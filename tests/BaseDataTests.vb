@@ -222,6 +222,20 @@ Public Class BaseDataTests
             End Sub)
         Assert.Equal((writable + other) & "|0", rights())
 
+        ' Ticking a write cell by hand, then clearing it, stores the column's TrueValue and FalseValue (1 and 0).
+        Dim click = Sub()
+                        Dim row = f.dgDetail1.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("d_code").Value) = "mnuBaseZone")
+                        f.dgDetail1.CurrentCell = row.Cells("d_writeauth")
+                        Raise(f.dgDetail1, "OnCellContentClick", New DataGridViewCellEventArgs(row.Cells("d_writeauth").ColumnIndex, row.Index))
+                        f.dgDetail1.CurrentCell = row.Cells("d_cdname")
+                        f.btnSave.PerformClick()
+                    End Sub
+        Run(click)
+        Assert.Equal((writable + other) & "|1", rights())
+        Assert.Equal("1", Scalar("SELECT writeauth FROM auths WHERE grpcode='" & g & "' AND itemcode='mnuBaseZone'"))
+        Run(click)
+        Assert.Equal((writable + other) & "|0", rights())
+
         SaveName(Of frmAuthSave)("tdGrp2")
         Run(Sub() f.btnDataEdit.PerformClick())
         Assert.Equal("tdGrp2", Scalar("SELECT cdname FROM authgroup WHERE code='" & g & "'"))

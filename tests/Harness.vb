@@ -115,6 +115,11 @@ Public Module Ui
                           End Sub)
     End Sub
 
+    ''' <summary>Raises a control event the way the control itself does (e.g. a grid double click).</summary>
+    Public Sub Raise(c As Object, method As String, e As EventArgs)
+        c.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
+    End Sub
+
     ''' <summary>Lets queued UI work (BeginInvoke, timers) run on the UI thread.</summary>
     Public Sub Pump()
         Application.DoEvents()

@@ -27,11 +27,6 @@ Public Class ReportTests
         Return id
     End Function
 
-    ''' <summary>Raises a control event the way the control itself does (e.g. a grid double click).</summary>
-    Private Shared Sub Raise(c As Object, method As String, e As EventArgs)
-        c.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
-    End Sub
-
     <Fact>
     Public Sub AssetReportTabsListInsertedRows()
         EnsureLogin()

@@ -68,8 +68,49 @@ Namespace Global.mjCtlDataGridView
         ' Mono commits a combo cell's shown text without mapping it back to the ValueMember, so combo columns get a cell that does.
         Protected Overrides Sub OnColumnAdded(ByVal e As DataGridViewColumnEventArgs)
             If TypeOf e.Column Is DataGridViewComboBoxColumn AndAlso Not TypeOf e.Column.CellTemplate Is ValueMemberComboCell Then e.Column.CellTemplate = New ValueMemberComboCell
+            ' Mono commits a ticked or cleared check box as Boolean, ignoring the column's TrueValue/FalseValue.
+            Dim chk As DataGridViewCheckBoxCell = TryCast(e.Column.CellTemplate, DataGridViewCheckBoxCell)
+            If chk IsNot Nothing AndAlso Not TypeOf chk Is TrueFalseValueCheckCell Then e.Column.CellTemplate = New TrueFalseValueCheckCell With {.TrueValue = chk.TrueValue, .FalseValue = chk.FalseValue, .ThreeState = chk.ThreeState}
             MyBase.OnColumnAdded(e)
         End Sub
+
+        ''' <summary>Stores TrueValue/FalseValue when set; Mono's own drawing and toggling read them back as True/False.</summary>
+        Private Class TrueFalseValueCheckCell
+            Inherits DataGridViewCheckBoxCell
+
+            Private m_bAsBoolean As Boolean
+
+            Public Overrides Function ParseFormattedValue(ByVal formattedValue As Object, ByVal cellStyle As DataGridViewCellStyle, ByVal formattedValueTypeConverter As TypeConverter, ByVal valueTypeConverter As TypeConverter) As Object
+                Dim value As Object = Nothing
+                If TypeOf formattedValue Is Boolean Then value = If(CBool(formattedValue), TrueValue, FalseValue)
+                Return If(value, MyBase.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter))
+            End Function
+
+            Protected Overrides Function GetValue(ByVal rowIndex As Integer) As Object
+                Dim value As Object = MyBase.GetValue(rowIndex)
+                If m_bAsBoolean AndAlso value IsNot Nothing AndAlso TrueValue IsNot Nothing AndAlso Convert.ToString(value) = Convert.ToString(TrueValue) Then Return True
+                If m_bAsBoolean AndAlso value IsNot Nothing AndAlso FalseValue IsNot Nothing AndAlso Convert.ToString(value) = Convert.ToString(FalseValue) Then Return False
+                Return value
+            End Function
+
+            Protected Overrides Sub Paint(ByVal graphics As Graphics, ByVal clipBounds As Rectangle, ByVal cellBounds As Rectangle, ByVal rowIndex As Integer, ByVal elementState As DataGridViewElementStates, ByVal value As Object, ByVal formattedValue As Object, ByVal errorText As String, ByVal cellStyle As DataGridViewCellStyle, ByVal advancedBorderStyle As DataGridViewAdvancedBorderStyle, ByVal paintParts As DataGridViewPaintParts)
+                m_bAsBoolean = True
+                MyBase.Paint(graphics, clipBounds, cellBounds, rowIndex, elementState, value, formattedValue, errorText, cellStyle, advancedBorderStyle, paintParts)
+                m_bAsBoolean = False
+            End Sub
+
+            Protected Overrides Sub OnContentClick(ByVal e As DataGridViewCellEventArgs)
+                m_bAsBoolean = True
+                MyBase.OnContentClick(e)
+                m_bAsBoolean = False
+            End Sub
+
+            Protected Overrides Sub OnKeyUp(ByVal e As KeyEventArgs, ByVal rowIndex As Integer)
+                m_bAsBoolean = True
+                MyBase.OnKeyUp(e, rowIndex)
+                m_bAsBoolean = False
+            End Sub
+        End Class
 
         Private Class ValueMemberComboCell
             Inherits DataGridViewComboBoxCell

@@ -43,6 +43,8 @@ Namespace Global.mjCtlDataGridView
             Finally
                 rs.Close()
             End Try
+            ' Mono leaves a grid that was filled but never shown without a current row; .NET makes the first one current.
+            If grid.CurrentCell Is Nothing AndAlso grid.Rows.Count > 0 Then grid.CurrentCell = grid.Rows(0).Cells.Cast(Of DataGridViewCell).FirstOrDefault(Function(c) c.Visible)
             Return True
         End Function
 
