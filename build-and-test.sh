@@ -1,12 +1,14 @@
 #!/usr/bin/env bash
-# Installs what is missing (Debian's mono-complete, xvfb, mariadb-server, socat), builds the program, the
+# Installs each Debian package that is missing (mono-complete, xvfb, mariadb-server, socat, cups, gcc, x11-utils), builds the program, the
 # maker-library stand-ins, the vendor server stand-in and the tests, then runs the tests under Xvfb against
 # a fresh test database.
 set -euo pipefail
 cd "$(dirname "$0")"
-if ! command -v mono >/dev/null || ! command -v xvfb-run >/dev/null || ! command -v mariadb >/dev/null || ! command -v lpadmin >/dev/null || ! command -v socat >/dev/null; then
+missing=$(for p in mono-complete xvfb xauth mariadb-server socat cups printer-driver-cups-pdf gcc x11-utils; do
+  [ "$(dpkg-query -W -f='${Status}' "$p" 2>/dev/null)" = "install ok installed" ] || echo "$p"; done)
+if [ -n "$missing" ]; then
   apt-get update -qq
-  DEBIAN_FRONTEND=noninteractive apt-get install -y -qq mono-complete xvfb xauth mariadb-server socat cups printer-driver-cups-pdf >/dev/null
+  DEBIAN_FRONTEND=noninteractive apt-get install -y -qq $missing >/dev/null
 fi
 export MONO_IOMAP=all
 dotnet build -nologo -v q -clp:ErrorsOnly stubs/VendorServer/VendorServer.vbproj
@@ -19,4 +21,4 @@ bash db-setup.sh "$AMS_TEST_DB" "$AMS_TEST_DB" ""
 rm -f "$out/DBS/AppConfig.xml"
 . stubs/standins.sh "$out"
 cd "$out"
-xvfb-run -a mono xunit.console.exe AMS.Tests.dll -noshadow -parallel none -appdomains denied "$@"
+xvfb-run -a env LD_PRELOAD="$PWD/ptymodem.so" mono xunit.console.exe AMS.Tests.dll -noshadow -parallel none -appdomains denied "$@"

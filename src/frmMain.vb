@@ -482,7 +482,8 @@ Public Class frmMain
     End Sub
 
     Private Sub mnuToolOpenDBFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuToolOpenDBFolder.Click
-        System.Diagnostics.Process.Start("explorer.exe", g_sAppPath & "\DBS")
+        ' Quoted: Mono parses the arguments as a shell does, where a bare backslash escapes the next character.
+        System.Diagnostics.Process.Start("explorer.exe", Chr(34) & g_sAppPath & "\DBS" & Chr(34))
     End Sub
 
     Private Sub mnuWindowCascade_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuWindowCascade.Click

@@ -55,7 +55,8 @@ Public Class frmPdaInstall
 
 #Region " Download "
     Private Sub btnOpenFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpenFolder.Click
-        Process.Start("explorer.exe", m_sDownPath)
+        ' Quoted, without the closing backslash that would escape the quote (Mono parses the arguments as a shell does).
+        Process.Start("explorer.exe", Chr(34) & m_sDownPath.TrimEnd("\"c) & Chr(34))
     End Sub
 
 

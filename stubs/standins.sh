@@ -24,6 +24,8 @@ cp "$_st/bin/mysqldump.exe" "$_app/mysqldump_$(printf %.4s "$_ver" | tr -d .).ex
 # Empty PDA device folder (key PDA_DevicePath in DBS/AppConfig.xml, default <app>/PDA_DEVICE)
 _dev=$(sed -n 's/.*key="PDA_DevicePath" value="\([^"]*\)".*/\1/p' "$_app/DBS/AppConfig.xml" 2>/dev/null || true)
 _dev=${_dev//\\//}; mkdir -p "${_dev:-$_app/PDA_DEVICE}"
+# Barcode label printer port: the preload library that answers a pseudo-terminal's modem-line requests (LD_PRELOAD)
+[ "$_app/ptymodem.so" -nt "$_st/ptymodem.c" ] || gcc -shared -fPIC -o "$_app/ptymodem.so" "$_st/ptymodem.c" -ldl
 # Card printer: CUPS with a CUPS-PDF queue as the default; each job becomes a PDF in the user's ~/PDF
 if command -v lpadmin >/dev/null; then
   lpstat -r 2>/dev/null | grep -q "is running" || service cups start >/dev/null 2>&1 || true

@@ -283,6 +283,60 @@ Public Class AssetRegisterTests
         Assert.Equal({bc(0), "B" & tg, (CLng(bc(0)) + 1).ToString("000000"), ""}, bc)
     End Sub
 
+    ''' <summary>Ticks the assets and prints their labels through a socat pair; returns what reached the printer's end.</summary>
+    Private Shared Function PrintLabels(f As frmAssetsMast, ParamArray codes As String()) As String
+        Dim port = "/tmp/ams-label-port", printer = IO.Path.GetTempFileName()
+        Using socat = Process.Start("socat", "-u pty,raw,echo=0,link=" & port & " OPEN:" & printer & ",append")
+            Try
+                Dim t = Now.AddSeconds(10)
+                While Not IO.File.Exists(port) AndAlso Now < t : Threading.Thread.Sleep(50) : End While
+                Run(Sub()
+                        Tick(f, codes)
+                        f.numCopies.Value = 2
+                        f.btnBarCodePrint.PerformClick()
+                    End Sub)
+                ' socat has passed everything on once the file stops growing.
+                Dim size = -1L
+                Do Until (size > 0 AndAlso size = New IO.FileInfo(printer).Length) OrElse Now > t
+                    size = New IO.FileInfo(printer).Length
+                    Threading.Thread.Sleep(300)
+                Loop
+            Finally
+                socat.Kill()
+            End Try
+        End Using
+        Dim sent = Text.Encoding.GetEncoding(51949).GetString(IO.File.ReadAllBytes(printer))
+        IO.File.Delete(printer)
+        Return sent
+    End Function
+
+    <Fact>
+    Public Sub PrintsBarcodeLabelsToTheSerialPrinter()
+        EnsureLogin()
+        Dim a = NewAsset("라벨", bcode:="L1" & tg), b = NewAsset("라벨", bcode:="L2" & tg), c = NewAsset("라벨")
+        Dim f = OpenMast()
+        For Each kv In {"Port|/tmp/ams-label-port", "LabelWidth|50", "LabelHeight|30", "LabelGap|3", "Reverse|0"}
+            SetLocalSetting("BarCodePrint_" & kv.Split("|"c)(0), kv.Split("|"c)(1))
+        Next
+        SetLocalSetting("BarCodePrint_Model", "TTP-243")
+        Dim tsc = PrintLabels(f, a, b)
+        SetLocalSetting("BarCodePrint_Model", "SLP-T400")
+        Dim slp = PrintLabels(f, a, b)
+        Dim found = Function(s As String, pattern As String) String.Join(",", Text.RegularExpressions.Regex.Matches(s, pattern).Cast(Of Text.RegularExpressions.Match).Select(Function(m) m.Groups(1).Value))
+        Assert.StartsWith("SIZE 50 mm,30 mm" & vbCrLf & "GAP 3 mm,0 mm" & vbCrLf & "DIRECTION 0" & vbCrLf & "CLS", tsc)
+        Assert.Equal("L1" & tg & ",L2" & tg, found(tsc, "@1=""(\w+)"""))
+        Assert.Equal("2,2", found(tsc, "PRINT 1,(\d+)"))
+        Assert.StartsWith("SW400" & vbCrLf & "SL240,24,G" & vbCrLf & "SOT" & vbCrLf & "CB", slp)
+        Assert.Equal("L1" & tg & ",L2" & tg, found(slp, "B1[^']*'(\w+)'"))
+        Assert.Equal("2,2", found(slp, "P1,(\d+)"))
+        ' A ticked asset without a barcode prints nothing.
+        Run(Sub()
+                Tick(f, c)
+                f.btnBarCodePrint.PerformClick()
+            End Sub)
+        Assert.StartsWith("선택된 자료 중 바코드가 입력된 자료가 한건도 없습니다.", Messages.Last())
+    End Sub
+
     <Fact>
     Public Sub AutoBarcodeOptionFillsNewAssetBarcode()
         EnsureLogin()

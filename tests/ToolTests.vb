@@ -349,6 +349,28 @@ Public Class ToolTests
         Assert.False(File.Exists(Path.Combine(Application.StartupPath, "PDA_WORK", "dbMain.db")))
     End Sub
 
+    ''' <summary>Waits for the Explorer stand-in's window on the folder (xmessage titled with it), closes it and tells whether it came.</summary>
+    Private Shared Function ExplorerShows(folder As String) As Boolean
+        Dim t = Now.AddSeconds(10)
+        Do Until Now > t
+            ' Mono names a process it started by the program it was asked for, so the command line tells.
+            For Each p In Process.GetProcesses()
+                Dim cmd = ""
+                Try : cmd = File.ReadAllText("/proc/" & p.Id & "/cmdline") : Catch ex As IOException : End Try
+                If cmd.StartsWith("xmessage") AndAlso cmd.Contains(folder) Then p.Kill() : Return True
+            Next
+            Threading.Thread.Sleep(100)
+        Loop
+        Return False
+    End Function
+
+    <Fact>
+    Public Sub OpensDataFolderInExplorer()
+        EnsureLogin()
+        Run(Sub() Main.mnuToolOpenDBFolder.PerformClick())
+        Assert.True(ExplorerShows(Application.StartupPath & "/DBS"))
+    End Sub
+
     <Fact>
     Public Sub PdaProgramVersionAndDownload()
         EnsureLogin(demo:=False)
@@ -361,10 +383,12 @@ Public Class ToolTests
                                        f.btnDownload.PerformClick()
                                        Dim t = Now.AddSeconds(10)
                                        Do Until f.btnOpenFolder.Visible OrElse Now > t : Pump() : Threading.Thread.Sleep(20) : Loop
+                                       f.btnOpenFolder.PerformClick()
                                        f.Close()
                                    End Sub)
         Run(Sub() Main.mnuPdaInstall.PerformClick())
         Assert.Equal("1.0.0", ver)
+        Assert.True(ExplorerShows(Application.StartupPath & "/DBS/Download"))
         Assert.Equal({"정말 다운로드 하시겠습니까?", "다운로드가 완료되었습니다. CAB파일을 PDA에 복사후 설치하셔야 합니다."}, Messages.ToArray())
         Assert.Equal(File.ReadAllBytes(Path.Combine(Application.StartupPath, "..", "..", "..", "stubs", "vendor", "download", "ams_pdaL_setup.CAB")), File.ReadAllBytes(cab))
     End Sub

@@ -1,4 +1,4 @@
-' ExportToExcel stands in for Excel: it writes an .xlsx with ClosedXML in the temp folder and opens it with the system's viewer.
+' ExportToExcel stands in for Excel: it writes an .xlsx with ClosedXML in the temp folder and asks the system to open it.
 Imports System.ComponentModel
 Imports ClosedXML.Excel
 
