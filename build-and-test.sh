@@ -1,7 +1,7 @@
 #!/usr/bin/env bash
-# Installs each Debian package that is missing (mono-complete, xvfb, mariadb-server, socat, cups, gcc, x11-utils), builds the program, the
-# maker-library stand-ins, the vendor server stand-in and the tests, then runs the tests under Xvfb against
-# a fresh test database.
+# Installs each Debian package that is missing (mono-complete, xvfb, mariadb-server, socat, cups, gcc, x11-utils),
+# builds the program, the maker-library stand-ins, the vendor server stand-in and the tests, then runs the tests
+# under Xvfb against a fresh test database.
 set -euo pipefail
 cd "$(dirname "$0")"
 missing=$(for p in mono-complete xvfb xauth mariadb-server socat cups printer-driver-cups-pdf gcc x11-utils; do

@@ -1,6 +1,7 @@
 #!/usr/bin/env bash
-# Starts the program: installs each Debian package that is missing, builds, starts MariaDB, creates the database mjams and its user
-# when missing, sets up the stand-ins and runs AMS.exe from its folder (under Xvfb when there is no display).
+# Starts the program: installs each Debian package that is missing, builds, starts MariaDB, creates the database
+# mjams and its user when missing, sets up the stand-ins and runs AMS.exe from its folder (under Xvfb when there is
+# no display).
 set -euo pipefail
 cd "$(dirname "$0")"
 missing=$(for p in mono-complete xvfb xauth mariadb-server socat cups printer-driver-cups-pdf gcc x11-utils fonts-nanum; do

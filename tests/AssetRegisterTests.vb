@@ -303,6 +303,7 @@ Public Class AssetRegisterTests
                 Loop
             Finally
                 socat.Kill()
+                IO.File.Delete(port)
             End Try
         End Using
         Dim sent = Text.Encoding.GetEncoding(51949).GetString(IO.File.ReadAllBytes(printer))

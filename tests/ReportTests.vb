@@ -1,5 +1,4 @@
 ' Reports, asset card, charts, cross-tab count and depreciation (jobs.md sections 4-7 and 14).
-Imports System.Reflection
 
 Public Class ReportTests
     ''' <summary>Adds a first-level code under the kind's root and named second-level children; returns the first-level code.</summary>
