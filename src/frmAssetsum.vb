@@ -101,14 +101,14 @@ Public Class frmAssetSum
         End While
         rs.Close()
 
-        '하위항목 없으면 자기자신 표시
+        '하위항목 없으면 자기자신 표시 (Mid keeps a level-3 code whole, as SUBSTR does)
         If Me.dgList.RowCount = 0 Then
             sSQL = "SELECT code, cdname FROM codetree"
             sSQL = sSQL & " WHERE code = '" & Replace(parentCode, "'", "''") & "'"
 
             If Not gDB.ExecuteReader(sSQL, rs) Then Exit Sub
             While rs.Read
-                rowIdx = Me.dgList.Rows.Add(New String() {rs("code").ToString.Substring(0, lv * 3 + 1), rs("cdname").ToString})
+                rowIdx = Me.dgList.Rows.Add(New String() {Mid(rs("code").ToString, 1, lv * 3 + 1), rs("cdname").ToString})
             End While
             rs.Close()
         End If

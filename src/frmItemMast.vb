@@ -229,6 +229,8 @@ Public Class frmItemMast
         If Not GetAuthUser("mnuBaseDept", False) Then
             tabMain.TabPages.Remove(tpgDept)
         End If
+        ' Under Mono removing the selected tab raises no SelectedIndexChanged, so the shared tree is moved here.
+        If tvItems.Parent IsNot tabMain.SelectedTab Then tabMain_SelectedIndexChanged(tabMain, EventArgs.Empty)
         ' This runs after tabs are removed, so the buttons reflect the tab that stays selected.
         AuthWriteable()
     End Sub

@@ -31,7 +31,7 @@ Public Class BaseDataTests
         EnsureLogin()
         Dim grp = Scalar("SELECT LPAD(MAX(code)+1,3,'0') FROM authgroup")
         Exec("INSERT INTO authgroup (code,cdname) VALUES ('" & grp & "','tdMenu')")
-        Exec("INSERT INTO auths (grpcode,itemcode,writeauth) VALUES ('" & grp & "','mnuBaseCustomer',0),('" & grp & "','mnuAssetRpt',0)")
+        Exec("INSERT INTO auths (grpcode,itemcode,writeauth) VALUES ('" & grp & "','mnuBaseCustomer',0),('" & grp & "','mnuAssetRpt',0),('" & grp & "','mnuBaseZone',1)")
         Exec("INSERT INTO local_user (code,username,loginid,loginpwd,deptcode,authcode) SELECT LPAD(MAX(code)+1,6,'0'),'tdMenu','TDMENU','pw','D000000000','" & grp & "' FROM local_user")
         Try
             Relogin("TDMENU", "pw")
@@ -41,12 +41,15 @@ Public Class BaseDataTests
                     Assert.Equal({True, True, False, False, False, True, True, False, False, False},
                                  {m.mnuBaseRoot.Enabled, m.mnuBaseCustomer.Enabled, m.mnuBaseItem.Enabled, m.mnuBaseUser.Enabled, m.mnuAssetRoot.Enabled,
                                   m.mnuAssetRptRoot.Enabled, m.mnuAssetRpt.Enabled, m.mnuAssetCard.Enabled, m.mnuDepreRoot.Enabled, m.mnuToolRoot.Enabled})
-                    Assert.Equal({True, True, False, False, False}, {m.toolCust.Enabled, m.toolAssetRpt.Enabled, m.toolBaseItem.Enabled, m.toolUser.Enabled, m.toolAsset.Enabled})
+                    Assert.Equal({True, True, True, False, False}, {m.toolCust.Enabled, m.toolAssetRpt.Enabled, m.toolBaseItem.Enabled, m.toolUser.Enabled, m.toolAsset.Enabled})
                     Assert.Empty(m.MdiChildren)
                 End Sub)
             ' Read right only: the customer screen opens without its write buttons.
             Dim f = OpenScreen(Of frmCustomerMast)(Main.mnuBaseCustomer)
             Assert.False(Run(Function() f.btnDataAdd.Enabled Or f.btnDataEdit.Enabled Or f.btnDataDel.Enabled))
+            ' Without the item right the base-code screen drops its item tab; the tree stands in the zone tab.
+            Dim b = OpenScreen(Of frmItemMast)(Main.mnuBaseZone)
+            Assert.Equal("tpgZone|tpgZone|Z000000000|True", Run(Function() b.tabMain.SelectedTab.Name & "|" & b.tvItems.Parent.Name & "|" & b.tvItems.Nodes(0).Name & "|" & b.btnDataAdd.Enabled))
         Finally
             BackToAdmin()
         End Try
@@ -222,18 +225,25 @@ Public Class BaseDataTests
             End Sub)
         Assert.Equal((writable + other) & "|0", rights())
 
-        ' Ticking a write cell by hand, then clearing it, stores the column's TrueValue and FalseValue (1 and 0).
-        Dim click = Sub()
-                        Dim row = f.dgDetail1.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("d_code").Value) = "mnuBaseZone")
-                        f.dgDetail1.CurrentCell = row.Cells("d_writeauth")
-                        Raise(f.dgDetail1, "OnCellContentClick", New DataGridViewCellEventArgs(row.Cells("d_writeauth").ColumnIndex, row.Index))
-                        f.dgDetail1.CurrentCell = row.Cells("d_cdname")
-                        f.btnSave.PerformClick()
+        ' Ticks and clears by hand store the column's TrueValue and FalseValue (1 and 0). Clearing read clears
+        ' write, and ticking write ticks read.
+        Dim click = Sub(col As String)
+                        Run(Sub()
+                                Dim row = f.dgDetail1.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("d_code").Value) = "mnuBaseZone")
+                                f.dgDetail1.CurrentCell = row.Cells(col)
+                                Raise(f.dgDetail1, "OnCellContentClick", New DataGridViewCellEventArgs(row.Cells(col).ColumnIndex, row.Index))
+                                f.dgDetail1.CurrentCell = row.Cells("d_cdname")
+                                f.btnSave.PerformClick()
+                            End Sub)
                     End Sub
-        Run(click)
+        click("d_writeauth")
         Assert.Equal((writable + other) & "|1", rights())
         Assert.Equal("1", Scalar("SELECT writeauth FROM auths WHERE grpcode='" & g & "' AND itemcode='mnuBaseZone'"))
-        Run(click)
+        click("d_readauth")
+        Assert.Equal((writable + other - 1) & "|0", rights())
+        click("d_writeauth")
+        Assert.Equal((writable + other) & "|1", rights())
+        click("d_writeauth")
         Assert.Equal((writable + other) & "|0", rights())
 
         SaveName(Of frmAuthSave)("tdGrp2")

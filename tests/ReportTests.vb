@@ -154,7 +154,9 @@ Public Class ReportTests
         EnsureLogin()
         Dim i = Tree("I", 705, "PC", "프린터"), z = Tree("Z", 705, "본관", "별관"), d = Tree("D", 705)
         Dim y = Now.Year
-        Asset("집계1", Child(i, 1), Child(z, 1), d, $"{y}-01-05", 0)
+        Dim room = Child(z, 1).Substring(0, 7) & "001" ' a level-3 zone with no children
+        Exec($"INSERT IGNORE INTO codetree (code, cdname, pcode, lv) VALUES ('{room}','회의실','{Child(z, 1)}',3)")
+        Asset("집계1", Child(i, 1), room, d, $"{y}-01-05", 0)
         Asset("집계2", Child(i, 1), Child(z, 2), d, $"{y}-01-05", 0)
         Asset("집계3", Child(i, 2), Child(z, 1), d, $"{y - 1}-03-01", 0)
         Asset("집계4", Child(i, 2), Child(z, 2), d, $"{y - 1}-03-01", 0, $"enddate='{y - 1}-12-31'")
@@ -163,8 +165,9 @@ Public Class ReportTests
         Dim grid = Run(Function()
                            f.cmbSumType.SelectedIndex = 0
                            Dim r As New List(Of String)
-                           For Each item In {i, Child(i, 1)} ' a leaf item counts in a column of its own
-                               f.fbItem.FindName(item) : f.fbZoneDept.FindName(z)
+                           ' A leaf item counts in a column of its own, a leaf zone in a row of its own.
+                           For Each pick In {({i, z}), ({Child(i, 1), z}), ({i, room})}
+                               f.fbItem.FindName(pick(0)) : f.fbZoneDept.FindName(pick(1))
                                f.btnQuery.PerformClick()
                                r.Add(String.Join(",", f.dgList.Columns.Cast(Of DataGridViewColumn).Skip(1).Select(Function(c) c.HeaderText)))
                                r.AddRange(f.dgList.Rows.Cast(Of DataGridViewRow).Select(Function(row) String.Join(",", row.Cells.Cast(Of DataGridViewCell).Skip(1).Select(Function(c) c.Value))))
@@ -173,7 +176,8 @@ Public Class ReportTests
                            Return r
                        End Function)
         Assert.Equal({"분류명,PC,프린터,분류계", "본관,1,1,2", "별관,1,0,1", "합계,2,1,3",
-                      "분류명,PC,분류계", "본관,1,1", "별관,1,1", "합계,2,2"}, grid.ToArray())
+                      "분류명,PC,분류계", "본관,1,1", "별관,1,1", "합계,2,2",
+                      "분류명,PC,프린터,분류계", "회의실,1,0,1", "합계,1,0,1"}, grid.ToArray())
     End Sub
 
     <Fact>

@@ -43,8 +43,7 @@ Public Class ToolTests
         Return {Scalar("SELECT MAX(code) - 1 FROM assets"), Scalar("SELECT MAX(code) FROM assets")}
     End Function
 
-    ' Edits a cell as a user would. Mono's combo cell parses the shown text itself as the value (it does not look
-    ' the display text up), so a combo pick is typed as its value.
+    ' Edits a cell as a user would; a combo pick is typed as the name its list shows.
     Private Shared Sub EditCell(g As DataGridView, row As Integer, col As String, value As Object)
         g.CurrentCell = g.Rows(row).Cells(col)
         g.BeginEdit(False)
@@ -56,7 +55,7 @@ Public Class ToolTests
     <Fact>
     Public Sub StocktakingRoundResultsMarkAllAndDelete()
         EnsureLogin()
-        Dim a = NewAssets("실사")
+        Dim a = NewAssets("실사"), shown = ""
         Dim s = OpenScreen(Of frmStocktakingMast)(Main.mnuStocktaking)
         OnDialog(Of frmStocktakingSave)(Sub(f) f.btnSave.PerformClick())
         Run(Sub() s.btnDataAdd.PerformClick())
@@ -66,9 +65,11 @@ Public Class ToolTests
                 s.dgMast.CurrentCell = s.dgMast.Rows.Cast(Of DataGridViewRow).First(Function(x) CStr(x.Cells("m_code").Value) = m).Cells("m_regdate")
                 s.btnQuery_Detail.PerformClick()
                 Dim r = s.dgDetail.Rows.Cast(Of DataGridViewRow).First(Function(x) CStr(x.Cells("d_asetcode").Value) = a(0)).Index
-                EditCell(s.dgDetail, r, "d_resultd", 2)
+                shown = s.dgDetail.Rows(r).Cells("d_usestat").FormattedValue & "|" & s.dgDetail.Rows(r).Cells("d_zonecode").FormattedValue
+                EditCell(s.dgDetail, r, "d_resultd", "불일치")
                 EditCell(s.dgDetail, r, "d_s_bigo", "책상 밑")
             End Sub)
+        Assert.Equal("사용|위치", shown)
         Assert.Equal("2|책상 밑", Scalar("SELECT CONCAT(resultd,'|',bigo) FROM stocktaking_t WHERE mcode=" & m & " AND asetcode=" & a(0)))
         Assert.Equal("0", Scalar("SELECT resultm FROM stocktaking_m WHERE code=" & m))
         Run(Sub() s.btnSameAll.PerformClick())

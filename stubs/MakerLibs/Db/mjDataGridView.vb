@@ -99,30 +99,56 @@ Namespace Global.mjCtlDataGridView
                 m_bAsBoolean = False
             End Sub
 
+            ' Mono toggles the box without telling the grid, which therefore raises no CurrentCellDirtyStateChanged.
             Protected Overrides Sub OnContentClick(ByVal e As DataGridViewCellEventArgs)
                 m_bAsBoolean = True
                 MyBase.OnContentClick(e)
                 m_bAsBoolean = False
+                If Not Me.ReadOnly Then DataGridView.NotifyCurrentCellDirty(True)
             End Sub
 
             Protected Overrides Sub OnKeyUp(ByVal e As KeyEventArgs, ByVal rowIndex As Integer)
                 m_bAsBoolean = True
                 MyBase.OnKeyUp(e, rowIndex)
                 m_bAsBoolean = False
+                If Not Me.ReadOnly AndAlso (e.KeyData And Keys.Space) = Keys.Space Then DataGridView.NotifyCurrentCellDirty(True)
             End Sub
         End Class
+
+        ''' <summary>Mono keeps no dirty state: the current cell is dirty while its edited value is not yet committed.</summary>
+        Public Shadows ReadOnly Property IsCurrentCellDirty As Boolean
+            Get
+                Dim cell As IDataGridViewEditingCell = TryCast(CurrentCell, IDataGridViewEditingCell)
+                Return cell IsNot Nothing AndAlso cell.EditingCellValueChanged
+            End Get
+        End Property
+
+        Public Overrides Sub NotifyCurrentCellDirty(ByVal dirty As Boolean)
+            MyBase.NotifyCurrentCellDirty(dirty)
+            OnCurrentCellDirtyStateChanged(EventArgs.Empty)
+        End Sub
 
         Private Class ValueMemberComboCell
             Inherits DataGridViewComboBoxCell
 
-            Public Overrides Function ParseFormattedValue(ByVal formattedValue As Object, ByVal cellStyle As DataGridViewCellStyle, ByVal formattedValueTypeConverter As TypeConverter, ByVal valueTypeConverter As TypeConverter) As Object
+            ''' <summary>The toMember of the list item whose fromMember reads as key, or Nothing.</summary>
+            Private Function MapItem(ByVal key As Object, ByVal fromMember As String, ByVal toMember As String) As Object
                 If DataSource IsNot Nothing AndAlso ValueMember <> "" AndAlso DisplayMember <> "" Then
                     For Each item As Object In ListBindingHelper.GetList(DataSource)
                         Dim props As PropertyDescriptorCollection = TypeDescriptor.GetProperties(item)
-                        If Convert.ToString(props(DisplayMember).GetValue(item)) = Convert.ToString(formattedValue) Then Return props(ValueMember).GetValue(item)
+                        If Convert.ToString(props(fromMember).GetValue(item)) = Convert.ToString(key) Then Return props(toMember).GetValue(item)
                     Next
                 End If
-                Return MyBase.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter)
+                Return Nothing
+            End Function
+
+            Public Overrides Function ParseFormattedValue(ByVal formattedValue As Object, ByVal cellStyle As DataGridViewCellStyle, ByVal formattedValueTypeConverter As TypeConverter, ByVal valueTypeConverter As TypeConverter) As Object
+                Return If(MapItem(formattedValue, DisplayMember, ValueMember), MyBase.ParseFormattedValue(formattedValue, cellStyle, formattedValueTypeConverter, valueTypeConverter))
+            End Function
+
+            ' Mono shows the stored value itself; the cell shows the DisplayMember of its item.
+            Protected Overrides Function GetFormattedValue(ByVal value As Object, ByVal rowIndex As Integer, ByRef cellStyle As DataGridViewCellStyle, ByVal valueTypeConverter As TypeConverter, ByVal formattedValueTypeConverter As TypeConverter, ByVal context As DataGridViewDataErrorContexts) As Object
+                Return If(MapItem(value, ValueMember, DisplayMember), MyBase.GetFormattedValue(value, rowIndex, cellStyle, valueTypeConverter, formattedValueTypeConverter, context))
             End Function
         End Class
 
