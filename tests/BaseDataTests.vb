@@ -47,9 +47,9 @@ Public Class BaseDataTests
             ' Read right only: the customer screen opens without its write buttons.
             Dim f = OpenScreen(Of frmCustomerMast)(Main.mnuBaseCustomer)
             Assert.False(Run(Function() f.btnDataAdd.Enabled Or f.btnDataEdit.Enabled Or f.btnDataDel.Enabled))
-            ' Without the item right the base-code screen drops its item tab; the tree stands in the zone tab.
+            ' Without the item right the base-code screen drops its item tab; the tree is shown in the zone tab.
             Dim b = OpenScreen(Of frmItemMast)(Main.mnuBaseZone)
-            Assert.Equal("tpgZone|tpgZone|Z000000000|True", Run(Function() b.tabMain.SelectedTab.Name & "|" & b.tvItems.Parent.Name & "|" & b.tvItems.Nodes(0).Name & "|" & b.btnDataAdd.Enabled))
+            Assert.Equal("tpgZone|tpgZone|True|Z000000000|True", Run(Function() b.tabMain.SelectedTab.Name & "|" & b.tvItems.Parent.Name & "|" & b.tvItems.Visible & "|" & b.tvItems.Nodes(0).Name & "|" & b.btnDataAdd.Enabled))
         Finally
             BackToAdmin()
         End Try
