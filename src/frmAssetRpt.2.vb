@@ -25,6 +25,7 @@ Partial Public Class frmAssetRpt
         If Not GetAuthUser("mnuAssetMemoRpt", False) Then
             tabMain.TabPages.Remove(TabPage5)
         End If
+        ShowSelectedTab(tabMain)
         InitControls()
     End Sub
 

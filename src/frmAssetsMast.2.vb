@@ -425,6 +425,7 @@ Partial Public Class frmAssetsMast
       If GetAuthUser("mnuAssetMaMemo", False) = False Then
          tabDetails.TabPages.Remove(TabPage4)
       End If
+      ShowSelectedTab(tabDetails)
 
       If g_bDemoUse = True AndAlso gDB.GetRowCount(TBL_NAME) > 500 Then
          Me.btnDataMainCopy.Enabled = False

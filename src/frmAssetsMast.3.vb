@@ -224,11 +224,12 @@ Partial Public Class frmAssetsMast
 
         ' Only the visible detail tab is loaded. Switching tabs calls back here with the skip
         ' turned off, so the other grids are filled lazily.
-        Select Case Me.tabDetails.SelectedIndex
-            Case 0 : Refresh_Detail_History(sCode)    '변경이력
-            Case 1 : Refresh_Detail_Repair(sCode)   '수리이력
-            Case 2 : Refresh_Detail_Lend(sCode)    '대여이력
-            Case 3 : Refresh_Detail_Memo(sCode)     '일정/메모
+        ' By the tab itself: Load removes the tabs the user may not see, which shifts the indexes.
+        Select Case Me.tabDetails.SelectedTab?.Name
+            Case "TabPage1" : Refresh_Detail_History(sCode)    '변경이력
+            Case "TabPage2" : Refresh_Detail_Repair(sCode)   '수리이력
+            Case "TabPage3" : Refresh_Detail_Lend(sCode)    '대여이력
+            Case "TabPage4" : Refresh_Detail_Memo(sCode)     '일정/메모
         End Select
     End Sub
 

@@ -229,9 +229,8 @@ Public Class frmItemMast
         If Not GetAuthUser("mnuBaseDept", False) Then
             tabMain.TabPages.Remove(tpgDept)
         End If
-        ' Under Mono removing the selected tab raises no SelectedIndexChanged and leaves the tab that stays hidden,
-        ' so it is shown and the shared tree is moved here.
-        If tvItems.Parent IsNot tabMain.SelectedTab Then tabMain.SelectedTab.Show() : tabMain_SelectedIndexChanged(tabMain, EventArgs.Empty)
+        ' Under Mono removing the selected tab raises no SelectedIndexChanged, so the shared tree is moved here.
+        If tvItems.Parent IsNot tabMain.SelectedTab Then ShowSelectedTab(tabMain) : tabMain_SelectedIndexChanged(tabMain, EventArgs.Empty)
         ' This runs after tabs are removed, so the buttons reflect the tab that stays selected.
         AuthWriteable()
     End Sub

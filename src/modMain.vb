@@ -292,6 +292,12 @@ Module modMain
         End Select
     End Function
 
+    ' Under Mono removing the selected tab (as the forms' Load does for tabs the user may not see) raises no
+    ' SelectedIndexChanged and leaves the tab that stays hidden; this shows it, as Windows does.
+    Public Sub ShowSelectedTab(ByVal tab As TabControl)
+        tab.SelectedTab?.Show()
+    End Sub
+
     ' 권한별 사용자 확인
     Public Function GetAuthUser(ByVal sAuthItem As String, Optional ChkWriteAuth As Boolean = False) As Boolean
         Dim rows() As DataRow

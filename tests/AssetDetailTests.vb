@@ -44,6 +44,25 @@ Public Class AssetDetailTests
     End Function
 
     <Fact>
+    Public Sub DetailAndReportTabsFollowTheUsersRights()
+        ' A group with the repair tab and the history report alone: the tab that stays first is shown and filled.
+        EnsureLogin()
+        BaseDataTests.AddUser("tdTabs", ("mnuAssetManage", 1), ("mnuAssetMaRepa", 1), ("mnuAssetHistoryRpt", 0))
+        Try
+            BaseDataTests.Relogin("TDTABS", "pw")
+            Dim code As String = Nothing
+            Dim f = OpenAsset("권한자산", "", 0, code)
+            Queue(Of frmAssetRepairSave)(Sub(d) d.txtBigo.Text = "권한 수리")
+            Run(Sub() f.btnDataRepairAdd.PerformClick())
+            Assert.Equal("TabPage2|True|권한 수리", Run(Function() f.tabDetails.SelectedTab.Name & "|" & f.tabDetails.SelectedTab.Visible & "|" & f.dgRepair.Rows(0).Cells("r_regbigo").Value))
+            Dim r = OpenScreen(Of frmAssetRpt)(Main.mnuAssetHistoryRpt)
+            Assert.Equal("TabPage2|True", Run(Function() r.tabMain.SelectedTab.Name & "|" & r.tabMain.SelectedTab.Visible))
+        Finally
+            BaseDataTests.BackToAdmin()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub RepairRequestEditCompleteDelete()
         Dim code As String = Nothing
         Dim f = OpenAsset("수리자산", "", 1, code)

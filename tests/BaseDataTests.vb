@@ -1,14 +1,22 @@
 ' Base data jobs: menus by permission, base codes, customers, employees, permission groups.
 Public Class BaseDataTests
     ' Leaves the program by its 종료 menu and logs in again through FrmLogin as the given user.
-    Private Shared Sub Relogin(user As String, pwd As String)
+    Friend Shared Sub Relogin(user As String, pwd As String)
         Run(Sub()
                 Main.mnuExit.PerformClick()
                 LoginOwnDb(OpenLogin(), user, pwd)
             End Sub)
     End Sub
 
-    Private Shared Sub BackToAdmin()
+    ' Adds a permission group named name with the given rights and a user of it, who logs in as name in capitals, password pw.
+    Friend Shared Sub AddUser(name As String, ParamArray rights() As (item As String, write As Integer))
+        Dim grp = Scalar("SELECT LPAD(MAX(code)+1,3,'0') FROM authgroup")
+        Exec("INSERT INTO authgroup (code,cdname) VALUES ('" & grp & "','" & name & "')")
+        Exec("INSERT INTO auths (grpcode,itemcode,writeauth) VALUES " & String.Join(",", rights.Select(Function(r) "('" & grp & "','" & r.item & "'," & r.write & ")")))
+        Exec("INSERT INTO local_user (code,username,loginid,loginpwd,deptcode,authcode) SELECT LPAD(MAX(code)+1,6,'0'),'" & name & "','" & name.ToUpper() & "','pw','D000000000','" & grp & "' FROM local_user")
+    End Sub
+
+    Friend Shared Sub BackToAdmin()
         Run(Sub() If Main.Visible Then Main.mnuExit.PerformClick() Else gDB.DBClose(True))
         EnsureLogin()
     End Sub
@@ -29,10 +37,7 @@ Public Class BaseDataTests
     <Fact>
     Public Sub MenusFollowTheUsersGroupRights()
         EnsureLogin()
-        Dim grp = Scalar("SELECT LPAD(MAX(code)+1,3,'0') FROM authgroup")
-        Exec("INSERT INTO authgroup (code,cdname) VALUES ('" & grp & "','tdMenu')")
-        Exec("INSERT INTO auths (grpcode,itemcode,writeauth) VALUES ('" & grp & "','mnuBaseCustomer',0),('" & grp & "','mnuAssetRpt',0),('" & grp & "','mnuBaseZone',1)")
-        Exec("INSERT INTO local_user (code,username,loginid,loginpwd,deptcode,authcode) SELECT LPAD(MAX(code)+1,6,'0'),'tdMenu','TDMENU','pw','D000000000','" & grp & "' FROM local_user")
+        AddUser("tdMenu", ("mnuBaseCustomer", 0), ("mnuAssetRpt", 0), ("mnuBaseZone", 1))
         Try
             Relogin("TDMENU", "pw")
             Run(Sub()
