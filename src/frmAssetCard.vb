@@ -366,7 +366,9 @@ Public Class frmAssetCard
 	Private Sub GetPrintDatas()
 		' Cleared so no value or photo from the previous card carries over.
 		Array.Clear(m_sDatas, 0, m_sDatas.Length)
+		Dim oldImg As Image = pic1.Image
 		pic1.Image = Nothing
+		If oldImg IsNot Nothing Then oldImg.Dispose()
 
 		Dim dgRow As DataGridViewRow = dgList.CurrentRow
 		If dgRow Is Nothing Then
