@@ -437,7 +437,7 @@ Partial Public Class frmAssetsMast
         Me.lblOffr.Text = rs.Item("offrname").ToString
         Me.lblUser.Text = rs.Item("username").ToString
         Me.lblCust.Text = rs.Item("compname").ToString
-        Me.lblAssetStat.Text = rs.Item("usestat_name")
+        Me.lblAssetStat.Text = rs.Item("usestat_name").ToString
         Me.lblBarcode.Text = rs.Item("bcode").ToString
         Me.lblBigo.Text = rs.Item("bigo").ToString
         For i As Integer = 1 To 8
