@@ -169,6 +169,7 @@ Partial Public Class frmAssetsMast
     Private Sub dgList_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles dgList.DragDrop
         Dim p As Point = Me.dgList.PointToClient(New Point(e.X, e.Y))
         Me.dragIndex = Me.dgList.HitTest(p.X, p.Y).RowIndex
+        If Me.dragIndex < 0 Then Return
 
         If e.Effect = DragDropEffects.Move Then
             Dim row As DataGridViewRow = DirectCast(e.Data.GetData(GetType(DataGridViewRow)), DataGridViewRow)
