@@ -637,8 +637,8 @@ Public Class frmAssetsBatchEdit
                 End If
 
                 ' The selected tab index is the picture slot, so tab 0 is pic1 and tab 5 is pic6.
-                ' GDI+ keeps the file open while the image loaded by FromFile is alive.
-                m_pic(Me.tab1.SelectedIndex).Image = Image.FromFile(dlg.FileName)
+                ' The file is read into memory first, so it is not kept open while the image is alive.
+                m_pic(Me.tab1.SelectedIndex).Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(dlg.FileName)))
                 m_pic(Me.tab1.SelectedIndex).Tag = dlg.FileName
                 ' SaveImage writes only slots with this flag set.
                 m_bImageTouch(tab1.SelectedIndex) = True

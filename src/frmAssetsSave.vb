@@ -305,6 +305,7 @@ Public Class frmAssetsSave
         ' ClearForm also empties txtCode and mFormData.Code, so the next save inserts another row.
         If chkContinue.Checked = True Then
             Call ClearForm()
+            If CBool(GetOptionValue("chkAutoBarcode", "False")) = True Then txtBarcode.Text = newBarcode()
             txtName.Select()
         Else
             Me.DialogResult = Windows.Forms.DialogResult.OK
@@ -554,8 +555,8 @@ Public Class frmAssetsSave
                     Exit Sub
                 End If
 
-                ' Image.FromFile keeps the file open for as long as the image is alive.
-                m_pic(tab1.SelectedIndex).Image = System.Drawing.Image.FromFile(fDlg.FileName)
+                ' The file is read into memory first, so it is not kept open while the image is alive.
+                m_pic(tab1.SelectedIndex).Image = System.Drawing.Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(fDlg.FileName)))
                 m_pic(tab1.SelectedIndex).Tag = fDlg.FileName
                 '
                 ' 이미지 변경하였으므로 업데이트 대상 변경.
