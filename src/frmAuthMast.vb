@@ -435,9 +435,24 @@ Public Class frmAuthMast
     End Sub
 
     Private Sub dgMast_RowEnter(sender As Object, e As DataGridViewCellEventArgs) Handles dgMast.RowEnter
+        Dim sNewCode As String = Convert.ToString(dgMast.Item("m_code", e.RowIndex).Value)
+        If btnSave.Enabled AndAlso sNewCode <> "" AndAlso sNewCode <> Convert.ToString(dgDetail1.Tag) AndAlso HasUnsavedAuth() Then
+            If MyYesNo("권한 변경사항이 저장되지 않았습니다." & vbCrLf & vbCrLf &
+                       "지금 저장하시겠습니까?", "저장확인", False) = Windows.Forms.DialogResult.Yes Then btnSave.PerformClick()
+        End If
         Refresh_Sheet_Detail1(e.RowIndex)
         Refresh_Sheet_Detail2(e.RowIndex)
     End Sub
+
+    Private Function HasUnsavedAuth() As Boolean
+        For Each drv As DataGridViewRow In dgDetail1.Rows
+            If Convert.ToString(drv.Cells("d_rowtag").Tag) = "t" Then Return True
+        Next
+        For Each drv As DataGridViewRow In dgDetail2.Rows
+            If Convert.ToString(drv.Cells("d2_rowtag").Tag) = "t" Then Return True
+        Next
+        Return False
+    End Function
 
     Private Sub InitGrid()
         Dim col As DataGridViewColumn
@@ -536,7 +551,10 @@ Public Class frmAuthMast
                         sQuery &= " WHERE grpcode = '" & SqlText(dgDetail1.Tag) & "'"
                         sQuery &= " AND itemcode = '" & SqlText(drv.Cells("d_code").Value) & "'"
 
-                        gDB.ExecuteNonQuery(sQuery)
+                        If gDB.ExecuteNonQuery(sQuery) <= 0 Then
+                            MyMsg("자료를 저장 할 수 없습니다.", "")
+                            Exit Sub
+                        End If
                         drv.Cells("d_rowtag").Value = ""
                     End If
                 Else
@@ -551,7 +569,10 @@ Public Class frmAuthMast
                         sQuery &= ", " & iWrite
                         sQuery &= ")"
 
-                        gDB.ExecuteNonQuery(sQuery)
+                        If gDB.ExecuteNonQuery(sQuery) <= 0 Then
+                            MyMsg("자료를 저장 할 수 없습니다.", "")
+                            Exit Sub
+                        End If
                         drv.Cells("d_rowtag").Value = "E"
                     Else
                         ' UPDATE
@@ -560,7 +581,10 @@ Public Class frmAuthMast
                         sQuery &= " WHERE grpcode = '" & SqlText(dgDetail1.Tag) & "'"
                         sQuery &= " AND itemcode = '" & SqlText(drv.Cells("d_code").Value) & "'"
 
-                        gDB.ExecuteNonQuery(sQuery)
+                        If gDB.ExecuteNonQuery(sQuery) < 0 Then
+                            MyMsg("자료를 저장 할 수 없습니다.", "")
+                            Exit Sub
+                        End If
                     End If
                 End If
 
@@ -587,7 +611,10 @@ Public Class frmAuthMast
                         sQuery &= " WHERE grpcode = '" & SqlText(dgDetail2.Tag) & "'"
                         sQuery &= " AND itemcode = '" & SqlText(drv.Cells("d2_code").Value) & "'"
 
-                        gDB.ExecuteNonQuery(sQuery)
+                        If gDB.ExecuteNonQuery(sQuery) <= 0 Then
+                            MyMsg("자료를 저장 할 수 없습니다.", "")
+                            Exit Sub
+                        End If
                         drv.Cells("d2_rowtag").Value = ""
                     End If
                 Else
@@ -598,7 +625,10 @@ Public Class frmAuthMast
                         sQuery &= ",'" & SqlText(drv.Cells("d2_code").Value) & "'"
                         sQuery &= ")"
 
-                        gDB.ExecuteNonQuery(sQuery)
+                        If gDB.ExecuteNonQuery(sQuery) <= 0 Then
+                            MyMsg("자료를 저장 할 수 없습니다.", "")
+                            Exit Sub
+                        End If
                         drv.Cells("d2_rowtag").Value = "E"
                     End If
                 End If
