@@ -115,7 +115,6 @@ Public Class frmDataBackup_mysql
             Dim sComd As String = "/c " & sMySqlDumpVer & " " & Chr(34) & modMain_define.g_sDBName & Chr(34) & _
                 " -h" & Chr(34) & modMain_define.g_sDBIP & Chr(34) & _
                 " -u" & Chr(34) & modMain_define.g_sDBID & Chr(34) & _
-                " -p" & Chr(34) & modMain_define.g_sDBPwd & Chr(34) & _
                 " > " & Chr(34) & sDestination & Chr(34)
 
             Dim SI As New System.Diagnostics.ProcessStartInfo
@@ -126,6 +125,8 @@ Public Class frmDataBackup_mysql
             SI.WindowStyle = ProcessWindowStyle.Hidden
             SI.CreateNoWindow = True
             SI.UseShellExecute = False
+            SI.WorkingDirectory = g_sAppPath
+            SI.EnvironmentVariables("MYSQL_PWD") = modMain_define.g_sDBPwd
             System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
             pnlStatus.Visible = True
             ' WaitForExit below blocks the UI thread, so the wait panel must be painted now or it
@@ -136,9 +137,16 @@ Public Class frmDataBackup_mysql
             Proc.Start()
             ' Blocks until the dump ends, which can take many minutes.
             Proc.WaitForExit()
+            Dim nExitCode As Integer = Proc.ExitCode
             Proc.Close()
             pnlStatus.Visible = False
             System.Windows.Forms.Cursor.Current = Cursors.Default
+
+            If nExitCode <> 0 Then
+                If System.IO.File.Exists(sDestination) Then System.IO.File.Delete(sDestination)
+                modCommon.MyMsg("백업에 실패했습니다.", "")
+                Exit Sub
+            End If
 
             modCommon.MyMsg("백업이 완료되었습니다." & vbNewLine & vbNewLine & sFName, "")
             ShowFiles()
