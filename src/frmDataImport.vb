@@ -59,7 +59,7 @@ Public Class frmDataImport
             dgList.Columns.Clear()
 
             ' .xlsx files use the ACE provider. Every other extension goes to Jet with Excel 8.0.
-            If sPath.EndsWith("xlsx") Then
+            If sPath.EndsWith("xlsx", StringComparison.OrdinalIgnoreCase) Then
                 sConnstring = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & sPath & "; Extended Properties=Excel 12.0;"
             Else
                 sConnstring = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & sPath & ";Extended Properties=Excel 8.0;"
@@ -80,15 +80,20 @@ Public Class frmDataImport
             cmdXls = New System.Data.OleDb.OleDbCommand("SELECT * FROM [Sheet1$]", cnXls)
             daXls = New System.Data.OleDb.OleDbDataAdapter
             daXls.SelectCommand = cmdXls
-            dsXls = New DataSet
-            daXls.Fill(dsXls)
+            Try
+                dsXls = New DataSet
+                daXls.Fill(dsXls)
 
-            dgList.DataSource = dsXls.Tables(0).DefaultView
+                dgList.DataSource = dsXls.Tables(0).DefaultView
+            Catch ex As Exception
+                MessageBox.Show(ex.Message, "엑셀파일 열기 실패")
+                Exit Sub
+            Finally
+                daXls.Dispose()
+                cmdXls.Dispose()
 
-            daXls.Dispose()
-            cmdXls.Dispose()
-
-            cnXls.Dispose()
+                cnXls.Dispose()
+            End Try
 
             Dim col As DataGridViewColumn
             ' Sorting is turned off so the grid stays in sheet order and the row numbers in
