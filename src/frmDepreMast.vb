@@ -299,9 +299,9 @@ Public Class frmDepreMast
                     Exit Sub
                 End If
 
-                ' An empty life means nothing can be derived, and it would divide by zero in the
+                ' An empty or zero life means nothing can be derived, and it would divide by zero in the
                 ' formulas.
-                If Not dgList("dep_years", e.RowIndex).Value.ToString() = "" Then
+                If Not dgList("dep_years", e.RowIndex).Value.ToString() = "" AndAlso CInt(dgList("dep_years", e.RowIndex).Value) <> 0 Then
                     Dim dec_round As Integer
 
                     If dgList("dec_round", e.RowIndex).Value.ToString() = "" Then
@@ -487,7 +487,7 @@ Public Class frmDepreMast
         For Each dr As DataGridViewRow In dgList.Rows
             ' Rows without an account or life cannot be recalculated and are skipped.
             If dr.Cells("dep_code").Value = 0 Then Continue For
-            If dr.Cells("dep_years").Value.ToString() = "" Then Continue For
+            If dr.Cells("dep_years").Value.ToString() = "" OrElse CInt(dr.Cells("dep_years").Value) = 0 Then Continue For
 
             If dr.Cells("dec_round").Value.ToString = "" Then
                 decRound = 0
