@@ -172,70 +172,73 @@ Public Class frmDepreRpt20
             ' Rows are grouped by dep_code, so each account's rows must arrive together; the ORDER
             ' BY below keeps them adjacent. An account's sums are written to its row only when the
             ' next account starts or after the loop ends.
-            While dr.Read()
-                '계정과목별 소계처리
-                If nPrevCode <> dr("dep_code") Then
-                    If nPrevCode <> -1 Then
-                        '새로운 로우 생성 전, 이전 감가법 그룹의 합계치를 출력함
-                        dgList.Item("dep_base", nRow).Value = arySt(0)
-                        dgList.Item("dep_in", nRow).Value = arySt(1)
-                        dgList.Item("dep_tot", nRow).Value = arySt(2)
-                        dgList.Item("dep_jangbu_base", nRow).Value = arySt(3)
-                        dgList.Item("dep_jangbu_tot", nRow).Value = arySt(4)
+            Try
+                While dr.Read()
+                    '계정과목별 소계처리
+                    If nPrevCode <> dr("dep_code") Then
+                        If nPrevCode <> -1 Then
+                            '새로운 로우 생성 전, 이전 감가법 그룹의 합계치를 출력함
+                            dgList.Item("dep_base", nRow).Value = arySt(0)
+                            dgList.Item("dep_in", nRow).Value = arySt(1)
+                            dgList.Item("dep_tot", nRow).Value = arySt(2)
+                            dgList.Item("dep_jangbu_base", nRow).Value = arySt(3)
+                            dgList.Item("dep_jangbu_tot", nRow).Value = arySt(4)
+                        End If
+
+                        '2레벨 소계
+                        For i = 0 To 4
+                            ' Runs before the clear below, so each finished account is added to the
+                            ' grand total once; on the first account arySt is still all zero.
+                            aryTotal(i) += arySt(i)
+                        Next
+
+                        '감가법 소계 배열 초기화
+                        Array.Clear(arySt, 0, arySt.Length)
+
+                        nRow = dgList.Rows.Add()
+
+                        dgList.Item("dep_code", nRow).Value = dr("dep_code")
+                        dgList.Item("dep_name", nRow).Value = dr("dep_name")
+                        dgList.Item("dep_type", nRow).Value = dr("dep_type")
+                        dgList.Item("dep_type_text", nRow).Value = dr("dep_type_text")
+
+                        nPrevCode = CInt(dr("dep_code"))
                     End If
 
-                    '2레벨 소계
-                    For i = 0 To 4
-                        ' Runs before the clear below, so each finished account is added to the
-                        ' grand total once; on the first account arySt is still all zero.
-                        aryTotal(i) += arySt(i)
-                    Next
+                    ' Only assets with a positive dep_code, a valid buy date and a buy date on or
+                    ' before the period end add to the sums; other assets still open their account's
+                    ' row but add nothing. Example: buyamount 1000, accumulated 300 at period end, 100
+                    ' of it this fiscal year gives opening accumulated 200, period 100, closing 300,
+                    ' opening book 800, closing book 700.
+                    If dr("dep_code") > 0 AndAlso IsDate(dr("buydate")) AndAlso dEndDate >= dr("buydate") Then
+                        ' dep_type 0 uses CalcDepre0 with dep_amt; any other value uses CalcDepre1
+                        ' with dep_rate.
+                        If dr("dep_type") = 0 Then
+                            '정액감가
+                            dDepreThisMon = modMain.CalcDepre0(dr("buyamount"), dr("dep_last"), dr("dep_years"), dr("buydate"), dr("dep_amt"), dEndDate, dDepreCurYear)
+                        Else
+                            '정률감가
+                            dDepreThisMon = modMain.CalcDepre1(dr("buyamount"), dr("dep_last"), dr("dep_years"), dr("buydate"), dr("dep_rate"), dEndDate, dDepreCurYear)
+                        End If
 
-                    '감가법 소계 배열 초기화
-                    Array.Clear(arySt, 0, arySt.Length)
-
-                    nRow = dgList.Rows.Add()
-
-                    dgList.Item("dep_code", nRow).Value = dr("dep_code")
-                    dgList.Item("dep_name", nRow).Value = dr("dep_name")
-                    dgList.Item("dep_type", nRow).Value = dr("dep_type")
-                    dgList.Item("dep_type_text", nRow).Value = dr("dep_type_text")
-
-                    nPrevCode = CInt(dr("dep_code"))
-                End If
-
-                ' Only assets with a positive dep_code, a valid buy date and a buy date on or
-                ' before the period end add to the sums; other assets still open their account's
-                ' row but add nothing. Example: buyamount 1000, accumulated 300 at period end, 100
-                ' of it this fiscal year gives opening accumulated 200, period 100, closing 300,
-                ' opening book 800, closing book 700.
-                If dr("dep_code") > 0 AndAlso IsDate(dr("buydate")) AndAlso dEndDate >= dr("buydate") Then
-                    ' dep_type 0 uses CalcDepre0 with dep_amt; any other value uses CalcDepre1
-                    ' with dep_rate.
-                    If dr("dep_type") = 0 Then
-                        '정액감가
-                        dDepreThisMon = modMain.CalcDepre0(dr("buyamount"), dr("dep_last"), dr("dep_years"), dr("buydate"), dr("dep_amt"), dEndDate, dDepreCurYear)
-                    Else
-                        '정률감가
-                        dDepreThisMon = modMain.CalcDepre1(dr("buyamount"), dr("dep_last"), dr("dep_years"), dr("buydate"), dr("dep_rate"), dEndDate, dDepreCurYear)
+                        '기초
+                        arySt(0) += (dDepreThisMon - dDepreCurYear)
+                        ' 당기상각액
+                        arySt(1) += dDepreCurYear
+                        ' 기말상각누계
+                        arySt(2) += dDepreThisMon
+                        ' - 기초
+                        arySt(3) += dr("buyamount") - (dDepreThisMon - dDepreCurYear)
+                        ' - 기말
+                        arySt(4) += dr("buyamount") - dDepreThisMon
                     End If
 
-                    '기초
-                    arySt(0) += (dDepreThisMon - dDepreCurYear)
-                    ' 당기상각액
-                    arySt(1) += dDepreCurYear
-                    ' 기말상각누계
-                    arySt(2) += dDepreThisMon
-                    ' - 기초
-                    arySt(3) += dr("buyamount") - (dDepreThisMon - dDepreCurYear)
-                    ' - 기말
-                    arySt(4) += dr("buyamount") - dDepreThisMon
-                End If
 
+                End While
 
-            End While
-
-            dr.Close()
+            Finally
+                dr.Close()
+            End Try
 
             '마지막 감가법 소계 처리
             If nRow <> -1 Then
