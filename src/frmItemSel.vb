@@ -297,7 +297,7 @@ Public Class frmItemSel
         If Not (txtFind.Text = "") Then
             If Not FindNodeInTreeView(tvItems, tvItems.Nodes, txtFind.Text) Then
                 Call MyMsg("[" & m_sTitle & "] 검색된 결과가 없습니다.", "")
-            Else
+            ElseIf tvItems.SelectedNode.Level > 0 Then
                 FindRecords = 1
                 Call SelectData()
             End If
