@@ -525,7 +525,7 @@ Public Class FrmLogin
     Private Function GetWebPostResult(ByVal url As String, ByVal postdata As String) As String
         Dim request As Net.WebRequest
         Dim stream As IO.Stream
-        Dim response As Net.HttpWebResponse
+        Dim response As Net.HttpWebResponse = Nothing
         Dim reader As IO.StreamReader
         Dim writer As IO.StreamWriter
         Dim sRtn As String = ""
@@ -551,6 +551,8 @@ Public Class FrmLogin
             response.Close()
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+        Finally
+            If response IsNot Nothing Then response.Close()
         End Try
 
         Return sRtn
