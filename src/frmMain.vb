@@ -555,6 +555,10 @@ Public Class frmMain
             ' X=100 with Width=120 draws the image at x=200, y=9.
             e.Graphics.DrawImage(closeImage, New Point(TabRect.X + (TabRect.Width - _imageLocation.X), _imageLocation.Y))
 
+            textBrush.Dispose()
+            sf.Dispose()
+            closeImage.Dispose()
+
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
