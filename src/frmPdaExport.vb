@@ -111,6 +111,7 @@ Public Class frmPdaExport
 
         '조사내보내기시 조사상태를 변경한다.
         sqlm = "UPDATE stocktaking_m SET pda_inout = 1, pda_outtime = '" & Now.ToString("yyyy-MM-dd HH:mm:ss") & "'"
+        If sWHR <> "" Then sqlm = sqlm & " WHERE " & sWHR
         If stocktakingLog(-2, -2, "수정") = 1 Then
             Return False
         Else
@@ -162,17 +163,19 @@ Public Class frmPdaExport
             dt2.Rows(i).SetAdded()
         Next
 
+        Dim bOK As Boolean = True
         Try
             da2.Update(dt2)
         Catch ex As Exception
             MessageBox.Show(ex.Message, "CopyTableDB1toDB2-" & sTbl)
+            bOK = False
         End Try
 
         dt.Dispose()
         dt2.Dispose()
         cmdb2.Dispose()
         da2.Dispose()
-        Return True
+        Return bOK
     End Function
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
