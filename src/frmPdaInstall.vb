@@ -27,6 +27,7 @@ Public Class frmPdaInstall
             sFileURL &= "ams_pdaL_setup.CAB" : m_sDownFileName = sFileName & ".CAB"
         End If
         txtDownPath.Text = m_sDownPath & m_sDownFileName
+        ProgressBar1.Value = 0
         Dim objWebClient As New System.Net.WebClient
         AddHandler objWebClient.DownloadFileCompleted, AddressOf Completed
         AddHandler objWebClient.DownloadProgressChanged, AddressOf ProgressChanged
@@ -34,8 +35,16 @@ Public Class frmPdaInstall
     End Sub
 
     Private Sub Completed(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
+        Dim objWebClient As System.Net.WebClient = DirectCast(sender, System.Net.WebClient)
+        RemoveHandler objWebClient.DownloadFileCompleted, AddressOf Completed
+        RemoveHandler objWebClient.DownloadProgressChanged, AddressOf ProgressChanged
+        objWebClient.Dispose()
         ProgressBar1.Value = 100
         lblStatus.Visible = False
+        If e.Error IsNot Nothing Then
+            MyMsg(e.Error.Message, "")
+            Exit Sub
+        End If
         btnOpenFolder.Visible = True
         If m_sDownFileName.EndsWith(".exe") = True Then
             If MyYesNo("다운로드가 완료되었습니다. 지금 설치하시겠습니까?", "PDA설치", True) = Windows.Forms.DialogResult.No Then Exit Sub
@@ -78,6 +87,8 @@ Public Class frmPdaInstall
         Catch ex As Exception
             MessageBox.Show(ex.Message, "GetNewVersion")
             Return ""
+        Finally
+            MyWebClient.Dispose()
         End Try
         Cursor.Current = Cursors.Default
 
