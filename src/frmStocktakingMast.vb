@@ -160,6 +160,8 @@ Public Class frmStocktakingMast
 
         If Me.dgMast.CurrentRow IsNot Nothing Then
             Call Refresh_Sheet_Detail(Me.dgMast.CurrentRow.Index)
+        Else
+            Me.dgDetail.Rows.Clear()
         End If
     End Sub
 
@@ -174,6 +176,7 @@ Public Class frmStocktakingMast
         Else
             ShowSaveForm = False
         End If
+        fs.Dispose()
     End Function
 
     Public Sub New()
@@ -447,6 +450,8 @@ Public Class frmStocktakingMast
         xSql = xSql & " resultd = 1"
         xSql = xSql & " WHERE mcode = " & pp
 
+        If stocktakingLog(pp, -4, "수정") = 1 Then Exit Sub
+
         If gDB.ExecuteNonQuery(xSql) > 0 Then
             For Each xDRow As DataGridViewRow In dgDetail.Rows
                 If xDRow.Cells("d_resultd").ValueType Is GetType(Int64) Then
@@ -460,8 +465,6 @@ Public Class frmStocktakingMast
             xSql = "UPDATE stocktaking_m SET"
             xSql = xSql & " resultm = 1"
             xSql = xSql & " WHERE code = " & pp
-
-            If stocktakingLog(pp, -4, "수정") = 1 Then Exit Sub
 
             If gDB.ExecuteNonQuery(xSql) > 0 Then
                 dgMast.Item("m_resultm", dgMast.CurrentRow.Index).Value = 1
