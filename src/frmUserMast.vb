@@ -198,6 +198,7 @@ Public Class frmUserMast
         Dim frm As New frmUserSave(eSaveMode, sParam)
         AddHandler frm.OnSaved, AddressOf EventSavedRow
         Dim ret = frm.ShowDialog(Me)
+        frm.Dispose()
         If ret = Windows.Forms.DialogResult.OK Then
             Return True
         Else
