@@ -111,11 +111,15 @@ Public Class frmUserSel
         '폼 이벤트 설정
         AddHandler frm.OnSaved, AddressOf EventSavedRow
 
-        If frm.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-            Return True
-        Else
-            Return False
-        End If
+        Try
+            If frm.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
+                Return True
+            Else
+                Return False
+            End If
+        Finally
+            frm.Dispose()
+        End Try
 
     End Function
 
