@@ -81,6 +81,8 @@ Module modMain_SQL
         Catch ex As Exception
             MessageBox.Show(ex.Message, "LoadOptionsDB Error!")
             Return False
+        Finally
+            If dr IsNot Nothing AndAlso Not dr.IsClosed Then dr.Close()
         End Try
     End Function
 
