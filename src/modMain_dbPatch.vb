@@ -251,6 +251,10 @@ Module modMain_dbPatch
 		sSQL &= "COLLATE ='euckr_korean_ci' "
 		sSQL &= "ENGINE = InnoDB;"
 		gDB.ExecuteNonQuery(sSQL)
+		Dim sTbl As String = gDB.ExecuteScalar("SHOW TABLES LIKE 'assets\_log'")
+		If sTbl = "" Then
+			Return False
+		End If
 
 		'실사내역상세로그 테이블생성
 		sSQL = "CREATE TABLE `stocktaking_log` ( "
@@ -280,6 +284,10 @@ Module modMain_dbPatch
 		sSQL &= "COLLATE ='euckr_korean_ci' "
 		sSQL &= "ENGINE = InnoDB "
 		gDB.ExecuteNonQuery(sSQL)
+		sTbl = gDB.ExecuteScalar("SHOW TABLES LIKE 'stocktaking\_log'")
+		If sTbl = "" Then
+			Return False
+		End If
 
 		'실사마스터테이블 필드추가 : [pda_inout] [pda_outtime]	[pda_intime]
 		If Not gDB.AddColumn("stocktaking_m", "pda_inout", mjDBBase.enmFieldType.FT_Integer, _
