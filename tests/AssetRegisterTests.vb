@@ -344,27 +344,30 @@ Public Class AssetRegisterTests
         Run(Sub() SetOptionValue("chkAutoBarcode", "False"))
         Dim f = OpenMast()
         Dim shown As New List(Of String)
-        Dim add = Sub()
+        ' With continuous entry the dialog stays open after a save for the next asset.
+        Dim add = Sub(again As Boolean)
                       Dialog(Of frmAssetsSave)(Sub(d)
                                                      shown.Add(d.txtBarcode.Text)
                                                      d.txtName.Text = "자동" & tg
                                                      d.fbItem.FindName("I000000000") : d.fbDept.FindName("D000000000") : d.fbZone.FindName("Z000000000")
+                                                     d.chkContinue.Checked = again
                                                      d.btnSave.PerformClick()
+                                                     If again Then shown.Add(d.txtBarcode.Text) : d.txtName.Text = "자동" & tg : d.btnSave.PerformClick()
                                                  End Sub)
                       Run(Sub() f.btnDataMainAdd.PerformClick())
                   End Sub
         Try
             Run(Sub() ClickBox(f.chkAutoBarcode))
             Assert.Equal("True", Scalar("SELECT optvalue FROM options WHERE optname='chkAutoBarcode'"))
-            add()
+            add(True)
             Run(Sub() ClickBox(f.chkAutoBarcode))
-            add()
+            add(False)
         Finally
             Run(Sub() SetOptionValue("chkAutoBarcode", "False"))
         End Try
         Assert.Matches("^\d{6}$", shown(0))
-        Assert.Equal({shown(0), ""}, shown)
-        Assert.Equal(shown(0) & ",", Scalar("SELECT GROUP_CONCAT(bcode ORDER BY code) FROM assets WHERE assetname='자동" & tg & "'"))
+        Assert.Equal({shown(0), (CLng(shown(0)) + 1).ToString("D6"), ""}, shown)
+        Assert.Equal(shown(0) & "," & shown(1) & ",", Scalar("SELECT GROUP_CONCAT(bcode ORDER BY code) FROM assets WHERE assetname='자동" & tg & "'"))
     End Sub
 
     <Fact>

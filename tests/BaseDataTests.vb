@@ -1,10 +1,10 @@
 ' Base data jobs: menus by permission, base codes, customers, employees, permission groups.
 Public Class BaseDataTests
     ' Leaves the program by its 종료 menu and logs in again through FrmLogin as the given user.
-    Friend Shared Sub Relogin(user As String, pwd As String)
+    Friend Shared Sub Relogin(user As String, pwd As String, Optional demo As Boolean = True)
         Run(Sub()
                 Main.mnuExit.PerformClick()
-                LoginOwnDb(OpenLogin(), user, pwd)
+                LoginOwnDb(OpenLogin(demo), user, pwd)
             End Sub)
     End Sub
 

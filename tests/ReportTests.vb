@@ -242,6 +242,8 @@ Public Class ReportTests
         Dim a1 = Asset("상각1", i, z, d, "2020-01-01", 1000000)
         ' Bought for 800,000 but its yearly amount still follows an older price.
         Dim a2 = Asset("상각2", i, z, d, "2020-01-01", 800000, "dep_code=7071, dep_years=4, dep_amt=100000")
+        ' Its life is set to zero below: nothing can be derived, and the edits after it still count.
+        Dim a3 = Asset("상각3", i, z, d, "2020-01-01", 600000, "dep_code=7071, dep_years=4, dep_amt=150000")
         Dim f = OpenScreen(Of frmDepreMast)(Main.mnuDepreManage)
         Dim shown = Run(Function()
                             f.fbItem.FindName(i)
@@ -255,10 +257,12 @@ Public Class ReportTests
                             f.dgList.EndEdit()
                             Dim r = f.dgList.Rows(0)
                             Dim s1 = $"{r.Cells("dep_type_text").Value},{r.Cells("dep_years").Value},{r.Cells("dep_last").Value},{r.Cells("dep_rate").Value}"
-                            f.dgList.CurrentCell = f.dgList("dep_years", 0)
-                            f.dgList.BeginEdit(True)
-                            f.dgList.EditingControl.Text = "4"
-                            f.dgList.EndEdit()
+                            For Each edit In {(row:=2, text:="0"), (row:=0, text:="4")}
+                                f.dgList.CurrentCell = f.dgList("dep_years", edit.row)
+                                f.dgList.BeginEdit(True)
+                                f.dgList.EditingControl.Text = edit.text
+                                f.dgList.EndEdit()
+                            Next
                             f.btnReCalc.PerformClick()
                             f.btnSave.PerformClick()
                             f.Close()
@@ -267,6 +271,7 @@ Public Class ReportTests
         Assert.Equal("정률법,5,50000,0.451", shown)
         Assert.Equal("7070,4,50000,0.527,0", Scalar($"SELECT CONCAT_WS(',', dep_code, dep_years, dep_last, dep_rate, dep_amt) FROM assets WHERE code={a1}"))
         Assert.Equal("7071,4,0,0,200000", Scalar($"SELECT CONCAT_WS(',', dep_code, dep_years, dep_last, dep_rate, dep_amt) FROM assets WHERE code={a2}"))
+        Assert.Equal("7071,0,0,0,150000", Scalar($"SELECT CONCAT_WS(',', dep_code, dep_years, dep_last, dep_rate, dep_amt) FROM assets WHERE code={a3}"))
         Assert.Contains("총 1건의 불일치 정보가 발견되었으며, 그 중 1건이 수정되었습니다.", Messages.Last())
     End Sub
 

@@ -76,6 +76,16 @@ Public Class ToolTests
         Assert.Equal("0", Scalar("SELECT COUNT(*) FROM stocktaking_t WHERE resultd<>1 AND mcode=" & m))
         Assert.Equal("1", Scalar("SELECT resultm FROM stocktaking_m WHERE code=" & m))
         Assert.Equal("일치", Run(Function() s.dgMast.CurrentRow.Cells("m_resultm_name").Value))
+        ' A period with no round clears the details too, so match-all has nothing to work on.
+        Run(Sub()
+                s.dtpDate1.Value = #1/1/2000# : s.dtpDate2.Value = #1/1/2000#
+                s.btnQuery.PerformClick()
+                s.btnSameAll.PerformClick()
+                s.dtpDate1.Value = Date.Today : s.dtpDate2.Value = Date.Today
+                s.btnQuery.PerformClick()
+                s.dgMast.CurrentCell = s.dgMast.Rows.Cast(Of DataGridViewRow).First(Function(x) CStr(x.Cells("m_code").Value) = m).Cells("m_regdate")
+            End Sub)
+        Assert.Equal("먼저 재물조사 자료를 조회 후 처리 가능합니다.", Messages.Last())
         Run(Sub() s.btnDataDel.PerformClick())
         Assert.Equal("0", Scalar("SELECT COUNT(*) FROM stocktaking_t WHERE mcode=" & m))
         Assert.Equal("0", Scalar("SELECT COUNT(*) FROM stocktaking_m WHERE code=" & m))
@@ -148,17 +158,25 @@ Public Class ToolTests
         Assert.Equal("죄송합니다.", Msg(0))
         EnsureLogin(demo:=False)
         Dim dir = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "ams_backup_" & Guid.NewGuid().ToString("N"))).FullName
-        Dim listed As String = Nothing
+        Dim listed As String = Nothing, leftAfterFailure = -1
+        Dim pwd = g_sDBPwd
         OnDialog(Of frmDataBackup_mysql)(Sub(f)
                                              f.FolderBrowserDialog1.SelectedPath = dir
                                              OnDialog(Of Form)(Sub(d) CType(d.AcceptButton, Button).PerformClick())
                                              f.btnFolderFind.PerformClick()
+                                             ' A dump refused by the server (a wrong password) fails and leaves no file.
+                                             g_sDBPwd = "wrong"
+                                             f.btnBackup.PerformClick()
+                                             g_sDBPwd = pwd
+                                             leftAfterFailure = Directory.GetFiles(dir).Length
                                              f.btnBackup.PerformClick()
                                              listed = String.Join("|", f.lstFiles.Items.Cast(Of String))
                                              f.Close()
                                          End Sub)
         Run(Sub() Main.mnuToolBackup.PerformClick())
         Assert.Equal(dir, GetLocalSetting("DataBackupPath"))
+        Assert.Equal(0, leftAfterFailure)
+        Assert.Contains("백업에 실패했습니다.", Messages)
         Dim dump = Directory.GetFiles(dir, "AMS_CS-*.dat").Single()
         Assert.Equal("백업이 완료되었습니다.", Msg(Messages.Count - 1))
         Assert.Contains(Path.GetFileName(dump), listed)
@@ -348,6 +366,17 @@ Public Class ToolTests
         Assert.Equal("12|사용>불용", Scalar("SELECT CONCAT(a.usestat, '|', h.valold, '>', h.valnew) FROM assets a JOIN asset_history h ON h.asetcode=a.code AND h.histtype='사용상태 변경(PDA)' WHERE a.code=" & a(0)))
         Assert.Equal("0", OnDevice("SELECT (SELECT SUM(rowmodify) FROM stocktaking_t) + (SELECT SUM(rowmodify) FROM assets)"))
         Assert.False(File.Exists(Path.Combine(Application.StartupPath, "PDA_WORK", "dbMain.db")))
+        ' A user kept to his own department (the root one) marks only its rounds as sent.
+        Exec("INSERT INTO stocktaking_m (regdate, deptcode) VALUES ('" & Date.Today.ToString("yyyy-MM-dd") & "','D000000000'), ('" & Date.Today.ToString("yyyy-MM-dd") & "','D001000000')")
+        Dim own = Scalar("SELECT MAX(code) - 1 FROM stocktaking_m")
+        BaseDataTests.AddUser("tdPda", ("mnuPdaExport", 1))
+        Try
+            BaseDataTests.Relogin("TDPDA", "pw", demo:=False)
+            export()
+        Finally
+            BaseDataTests.BackToAdmin()
+        End Try
+        Assert.Equal("1,0", Scalar("SELECT GROUP_CONCAT(pda_inout ORDER BY code) FROM stocktaking_m WHERE code >= " & own))
     End Sub
 
     ''' <summary>Waits for the Explorer stand-in's window on the folder (xmessage titled with it), closes it and tells whether it came.</summary>
