@@ -83,7 +83,7 @@ CREATE TABLE assets (
   PRIMARY KEY (code)
 ) ENGINE=InnoDB;
 
--- Deleting an asset deletes its history, repairs, lends, memos and stock-taking rows (frmAssetsMast.2.vb message).
+-- Deleting an asset deletes its history, repairs, lends, memos and stock-taking rows (frmAssetsMast.List.vb message).
 CREATE TABLE asset_history (
   code INT NOT NULL AUTO_INCREMENT, asetcode INT NOT NULL, histtype VARCHAR(50) NOT NULL DEFAULT '',
   valold VARCHAR(200) NOT NULL DEFAULT '', valnew VARCHAR(200) NOT NULL DEFAULT '', reg_ucode VARCHAR(6) NOT NULL DEFAULT '',
