@@ -35,10 +35,7 @@ Public Class frmPdaInstall
     End Sub
 
     Private Sub Completed(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
-        Dim objWebClient As System.Net.WebClient = DirectCast(sender, System.Net.WebClient)
-        RemoveHandler objWebClient.DownloadFileCompleted, AddressOf Completed
-        RemoveHandler objWebClient.DownloadProgressChanged, AddressOf ProgressChanged
-        objWebClient.Dispose()
+        DirectCast(sender, System.Net.WebClient).Dispose()
         ProgressBar1.Value = 100
         lblStatus.Visible = False
         If e.Error IsNot Nothing Then
