@@ -322,9 +322,10 @@ Public Class frmItemMast
     Private Sub tvwItems_KeyPress(sender As Object, e As KeyPressEventArgs) Handles tvItems.KeyPress
         Select Case e.KeyChar
             Case ChrW(Keys.Enter)
-                ' Handled stops Enter from getting default key processing.
+                ' Handled stops Enter from getting default key processing. PerformClick, as F3 does,
+                ' follows the write permission.
                 e.Handled = True
-                DataEdit()
+                btnDataEdit.PerformClick()
         End Select
     End Sub
     Private Sub tabMain_SelectedIndexChanged(sender As Object, e As EventArgs) Handles tabMain.SelectedIndexChanged

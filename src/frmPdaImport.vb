@@ -140,8 +140,9 @@ Public Class frmPdaImport
                     Dim new_caption As String
 
                     If rs!usestat <> r!usestat Then
-                        old_caption = r!usestat_name
-                        new_caption = rs!usestat_name
+                        ' usestat_name comes from a LEFT JOIN and is DBNull for a status missing from codebases.
+                        old_caption = r!usestat_name.ToString
+                        new_caption = rs!usestat_name.ToString
                         AssetHistorySave(rs!code, "사용상태 변경(PDA)", old_caption, new_caption)
                         bHistory = True
                     End If

@@ -339,7 +339,7 @@ Module modMain
         Loop
         dr.Close()
 
-        cmb1.SelectedIndex = 0
+        If cmb1.Items.Count > 0 Then cmb1.SelectedIndex = 0
     End Sub
 
     ' 감각상각 리스트를 콤보박스에 채운다. cmb1:콤보박스(DROPDOWNLIST), bEmptyItem: 빈아이템 포함여부

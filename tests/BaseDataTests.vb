@@ -37,7 +37,7 @@ Public Class BaseDataTests
     <Fact>
     Public Sub MenusFollowTheUsersGroupRights()
         EnsureLogin()
-        AddUser("tdMenu", ("mnuBaseCustomer", 0), ("mnuAssetRpt", 0), ("mnuBaseZone", 1))
+        AddUser("tdMenu", ("mnuBaseCustomer", 0), ("mnuAssetRpt", 0), ("mnuBaseZone", 1), ("mnuBaseDept", 0))
         Try
             Relogin("TDMENU", "pw")
             Run(Sub()
@@ -55,6 +55,14 @@ Public Class BaseDataTests
             ' Without the item right the base-code screen drops its item tab; the tree is shown in the zone tab.
             Dim b = OpenScreen(Of frmItemMast)(Main.mnuBaseZone)
             Assert.Equal("tpgZone|tpgZone|True|Z000000000|True", Run(Function() b.tabMain.SelectedTab.Name & "|" & b.tvItems.Parent.Name & "|" & b.tvItems.Visible & "|" & b.tvItems.Nodes(0).Name & "|" & b.btnDataAdd.Enabled))
+            ' Read right only on 부서: Enter in the tree does not reach the edit either (its root message would show).
+            Assert.False(Run(Function()
+                                 b.tabMain.SelectedTab = b.tpgDept
+                                 b.tvItems.SelectedNode = b.tvItems.Nodes(0)
+                                 Raise(b.tvItems, "OnKeyPress", New KeyPressEventArgs(ChrW(Keys.Enter)))
+                                 Return b.btnDataEdit.Enabled
+                             End Function))
+            Assert.DoesNotContain(Messages, Function(s) s.Contains("최상위"))
         Finally
             BackToAdmin()
         End Try

@@ -355,6 +355,8 @@ Public Class ToolTests
         OnDevice("UPDATE stocktaking_t SET resultd=2, bigo='파손', rowmodify=1 WHERE mcode=" & m & " AND asetcode=" & a(0))
         OnDevice("UPDATE stocktaking_t SET resultd=1, rowmodify=1 WHERE mcode=" & m & " AND asetcode=" & a(1))
         OnDevice("UPDATE assets SET usestat=12, rowmodify=1 WHERE code=" & a(0))
+        ' A status the code table does not name.
+        OnDevice("UPDATE assets SET usestat=9, rowmodify=1 WHERE code=" & a(1))
         OnDialog(Of frmPdaImport)(Sub(f)
                                       f.btnImport.PerformClick()
                                       f.Close()
@@ -364,6 +366,7 @@ Public Class ToolTests
         Assert.Equal("2:파손,1:", Scalar("SELECT GROUP_CONCAT(resultd, ':', bigo ORDER BY asetcode) FROM stocktaking_t WHERE mcode=" & m))
         Assert.Equal("2|2", Scalar("SELECT CONCAT(resultm, '|', pda_inout) FROM stocktaking_m WHERE code=" & m))
         Assert.Equal("12|사용>불용", Scalar("SELECT CONCAT(a.usestat, '|', h.valold, '>', h.valnew) FROM assets a JOIN asset_history h ON h.asetcode=a.code AND h.histtype='사용상태 변경(PDA)' WHERE a.code=" & a(0)))
+        Assert.Equal("9|사용>", Scalar("SELECT CONCAT(a.usestat, '|', h.valold, '>', h.valnew) FROM assets a JOIN asset_history h ON h.asetcode=a.code AND h.histtype='사용상태 변경(PDA)' WHERE a.code=" & a(1)))
         Assert.Equal("0", OnDevice("SELECT (SELECT SUM(rowmodify) FROM stocktaking_t) + (SELECT SUM(rowmodify) FROM assets)"))
         Assert.False(File.Exists(Path.Combine(Application.StartupPath, "PDA_WORK", "dbMain.db")))
         ' A user kept to his own department (the root one) marks only its rounds as sent.
