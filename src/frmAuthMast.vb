@@ -61,46 +61,17 @@ Public Class frmAuthMast
         If btnSave.Enabled = False Then Exit Sub
 
         ' 저장되지 않으면 종료 못하게...........................
-        ' 화면별 권한
-        For Each drv As DataGridViewRow In dgDetail1.Rows
-            ' A rowtag cell carries two separate markers. Its Tag is "t" while the row has unsaved
-            ' edits, and its Value is "E" when an auths row already exists for it. The first
-            ' edited row decides the prompt, and every answer leaves the handler, so the question
-            ' is asked at most once.
-            If Not drv.Cells("d_rowtag").Tag <> "t" Then
-
-                Select Case MyYesNoCancel("권한 변경사항이 저장되지 않았습니다." & vbCrLf & vbCrLf &
-                                    "지금 저장하시겠습니까?", "저장확인", MessageBoxDefaultButton.Button3)
-                    Case Windows.Forms.DialogResult.Yes
-                        btnSave.PerformClick()
-                        Exit Sub
-                    Case Windows.Forms.DialogResult.Cancel
-                        e.Cancel = True
-                        Exit Sub
-                End Select
-                ' A No answer lets the form close and drops the edits.
-                Exit Sub
-
-            End If
-        Next
-        ' 기타권한
-        For Each drv As DataGridViewRow In dgDetail2.Rows
-            ' The same check for the other-privilege grid runs only if no screen row was edited.
-            If Not drv.Cells("d2_rowtag").Tag <> "t" Then
-
-                Select Case MyYesNoCancel("권한 변경사항이 저장되지 않았습니다." & vbCrLf & vbCrLf &
-                                    "지금 저장하시겠습니까?", "저장확인", MessageBoxDefaultButton.Button3)
-                    Case Windows.Forms.DialogResult.Yes
-                        btnSave.PerformClick()
-                        Exit Sub
-                    Case Windows.Forms.DialogResult.Cancel
-                        e.Cancel = True
-                        Exit Sub
-                End Select
-                Exit Sub
-
-            End If
-        Next
+        ' 화면별 권한, 기타권한: one question for both grids.
+        If HasUnsavedAuth() Then
+            Select Case MyYesNoCancel("권한 변경사항이 저장되지 않았습니다." & vbCrLf & vbCrLf &
+                                "지금 저장하시겠습니까?", "저장확인", MessageBoxDefaultButton.Button3)
+                Case Windows.Forms.DialogResult.Yes
+                    btnSave.PerformClick()
+                Case Windows.Forms.DialogResult.Cancel
+                    e.Cancel = True
+            End Select
+            ' A No answer lets the form close and drops the edits.
+        End If
 
     End Sub
 
@@ -444,6 +415,8 @@ Public Class frmAuthMast
         Refresh_Sheet_Detail2(e.RowIndex)
     End Sub
 
+    ' A rowtag cell carries two separate markers. Its Tag is "t" while the row has unsaved edits, and
+    ' its Value is "E" when an auths row already exists for it.
     Private Function HasUnsavedAuth() As Boolean
         For Each drv As DataGridViewRow In dgDetail1.Rows
             If Convert.ToString(drv.Cells("d_rowtag").Tag) = "t" Then Return True
